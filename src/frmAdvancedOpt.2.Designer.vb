@@ -1,0 +1,52 @@
+Partial Class frmAdvancedOpt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rtbEncode1stTone As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbEncode2ndTone As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbEncodeAllCallTone As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbDecode1stTone As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbDecode2ndTone As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbEncodeAllCallDur As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbEncode2ndDur As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbEncode1stDur As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbDecode2ndDur As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbDecode1stDur As System.Windows.Forms.RichTextBox
+    Friend WithEvents rbDTMF As System.Windows.Forms.RadioButton
+    Friend WithEvents rb2Tone As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlPriDTMF As System.Windows.Forms.Panel
+    Friend WithEvents pnlPri2Tone As System.Windows.Forms.Panel
+    Friend WithEvents pnlSigOptions As System.Windows.Forms.Panel
+    Friend WithEvents rtbPriUnit As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbAllCall As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbGrpCall As System.Windows.Forms.RichTextBox
+    Friend WithEvents pnlSec2Tone As System.Windows.Forms.Panel
+    Friend WithEvents pnlSecDTMF As System.Windows.Forms.Panel
+    Friend WithEvents rtbSecUnit As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblSecUnit As System.Windows.Forms.Label
+    Friend WithEvents flpPrimary As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents lblflpPrimary As System.Windows.Forms.Label
+    Friend WithEvents flpSecondary As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents lblflpSecondary As System.Windows.Forms.Label
+    Friend WithEvents lblAllCall As System.Windows.Forms.Label
+    Friend WithEvents lblGrpCall As System.Windows.Forms.Label
+    Friend WithEvents lblUnitCall As System.Windows.Forms.Label
+    Friend WithEvents rbSelcall As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlAnalog As System.Windows.Forms.Panel
+    Friend WithEvents pnlDigital As System.Windows.Forms.Panel
+    Friend WithEvents lblDigitalSecondary As System.Windows.Forms.Label
+    Friend WithEvents rtbDigitalSecondary As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblDigitalPrimary As System.Windows.Forms.Label
+    Friend WithEvents rtbDigitalPrimary As System.Windows.Forms.RichTextBox
+    Friend WithEvents flpDigital_Analog As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents pnlPrimaryTones As System.Windows.Forms.Panel
+    Friend WithEvents pnlSecondaryTones As System.Windows.Forms.Panel
+    Friend WithEvents pnlPrimary As System.Windows.Forms.Panel
+    Public WithEvents ChkDecod_w_Subtone As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlSecondary As System.Windows.Forms.Panel
+    Friend WithEvents lblSwOpt As System.Windows.Forms.Label
+    Friend WithEvents lblListenIn As System.Windows.Forms.Label
+    Friend WithEvents pnlSwOpt As System.Windows.Forms.Panel
+    Public WithEvents _optGuardMode_2 As System.Windows.Forms.RadioButton
+    Public WithEvents _optGuardMode_3 As System.Windows.Forms.RadioButton
+    Public WithEvents _optGuardMode_4 As System.Windows.Forms.RadioButton
+End Class

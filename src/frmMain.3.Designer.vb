@@ -1,0 +1,76 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rtbBeepVol As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblMicGain As System.Windows.Forms.Label
+    Friend WithEvents lblVolume As System.Windows.Forms.Label
+
+
+    Friend WithEvents pnlVolume As System.Windows.Forms.Panel
+    Friend WithEvents pnlCallBoxOptions As System.Windows.Forms.Panel
+    Friend WithEvents lblCallBoxOptions As System.Windows.Forms.Label
+    Friend WithEvents pnlStatus As System.Windows.Forms.Panel
+    Friend WithEvents lblComStatus As System.Windows.Forms.Label
+    Friend WithEvents flpMain As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents pnlMain As System.Windows.Forms.Panel
+    Friend WithEvents pnlStatus2 As System.Windows.Forms.Panel
+    Public WithEvents rbSendCallToneLow As System.Windows.Forms.RadioButton
+    Public WithEvents rbSendCallToneHigh As System.Windows.Forms.RadioButton
+    Public WithEvents rbSendCallToneDis As System.Windows.Forms.RadioButton
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents rtbCALLTONEDuration As System.Windows.Forms.RichTextBox
+    Friend WithEvents pnlCallToneDuration As System.Windows.Forms.Panel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblpnlNXDN As System.Windows.Forms.Label
+    Friend WithEvents pnlNXDN As System.Windows.Forms.Panel
+    Friend WithEvents rtbGenUnitID As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblGenUnitID As System.Windows.Forms.Label
+    Friend WithEvents pnlTune As System.Windows.Forms.Panel
+    Friend WithEvents lblSelect As System.Windows.Forms.Label
+    Friend WithEvents flpSelect As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents pnlSelect As System.Windows.Forms.Panel
+    Public WithEvents cmdDTMF As System.Windows.Forms.Button
+    Public WithEvents cmdFreq As System.Windows.Forms.Button
+    Public WithEvents cmdTone As System.Windows.Forms.Button
+    Public WithEvents cmdExit As System.Windows.Forms.Button
+    Public WithEvents cmdPower As System.Windows.Forms.Button
+    Public WithEvents cmdDev As System.Windows.Forms.Button
+    Public WithEvents cmdModBal As System.Windows.Forms.Button
+    Public WithEvents cmdUser As System.Windows.Forms.Button
+    Public WithEvents cmdReset As System.Windows.Forms.Button
+    Friend WithEvents rtbFreq As System.Windows.Forms.RichTextBox
+    Friend WithEvents pnl2Tone As System.Windows.Forms.Panel
+    Friend WithEvents lbl2Tone As System.Windows.Forms.Label
+    Friend WithEvents pnl2Tone2 As System.Windows.Forms.Panel
+    Public WithEvents _OptSelect_30 As System.Windows.Forms.RadioButton
+    Friend WithEvents rtb2toneWBDev As System.Windows.Forms.RichTextBox
+    Public WithEvents _OptSelect_36 As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbDTMFDevHelp As System.Windows.Forms.RichTextBox
+    Public WithEvents _hsbAdjust_7 As System.Windows.Forms.HScrollBar
+    Friend WithEvents rtb2toneNBDev As System.Windows.Forms.RichTextBox
+    Public WithEvents _OptSelect_35 As System.Windows.Forms.RadioButton
+    Public WithEvents cmdCancel_7 As System.Windows.Forms.Button
+    Friend WithEvents rtbDTMFOffTime As System.Windows.Forms.RichTextBox
+    Public WithEvents _cmdSave_7 As System.Windows.Forms.Button
+    Friend WithEvents rtbDTMFOnTime As System.Windows.Forms.RichTextBox
+    Public WithEvents _OptSelect_34 As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbDTMFStartDly As System.Windows.Forms.RichTextBox
+    Public WithEvents _cmdTune_7 As System.Windows.Forms.Button
+    Friend WithEvents rtb2ToneStartDly As System.Windows.Forms.RichTextBox
+    Public WithEvents _OptSelect_31 As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbSidetoneLvl As System.Windows.Forms.RichTextBox
+    Public WithEvents _OptSelect_33 As System.Windows.Forms.RadioButton
+    Public WithEvents _OptSelect_32 As System.Windows.Forms.RadioButton
+    Public WithEvents _lblFreq_0 As System.Windows.Forms.Label
+    Friend WithEvents pnlPower As System.Windows.Forms.Panel
+    Friend WithEvents lblPower As System.Windows.Forms.Label
+    Friend WithEvents pnlPower2 As System.Windows.Forms.Panel
+    Friend WithEvents rtbHighPwrBal As System.Windows.Forms.RichTextBox
+    Public WithEvents _OptSelect_21 As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbLowPwrBal As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbHighPwr As System.Windows.Forms.RichTextBox
+    Public WithEvents _OptSelect_22 As System.Windows.Forms.RadioButton
+    Public WithEvents _OptSelect_23 As System.Windows.Forms.RadioButton
+    Friend WithEvents rtbPowerHelp As System.Windows.Forms.RichTextBox
+    Public WithEvents _OptSelect_20 As System.Windows.Forms.RadioButton
+End Class

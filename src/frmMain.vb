@@ -1,0 +1,100 @@
+#Region " IMPORTS "
+Imports System
+Imports Microsoft.Win32
+Imports System.IO.Ports
+Imports System.Net.NetworkInformation
+Imports System.IO
+Imports System.Threading
+#End Region
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents rtbDMRUnitID As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblDMRUnitID As System.Windows.Forms.Label
+    Friend WithEvents flpDigital As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents pnl_NXDN As System.Windows.Forms.Panel
+    Friend WithEvents pnl_DMR As System.Windows.Forms.Panel
+    Friend WithEvents rtbHangTime As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents tlpTX_Analog_Digital As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents rbNXDN_DMR_TX As System.Windows.Forms.RadioButton
+    Friend WithEvents rbAnalogTX As System.Windows.Forms.RadioButton
+    Friend WithEvents tsmDMR_Firmware As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tlpCallTone As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents chkSetFreq As System.Windows.Forms.CheckBox
+    Friend WithEvents tsmAditionalOptions As System.Windows.Forms.ToolStripMenuItem
+
+    ' APIs used for shell process
+
+    ' ShellExecute() and FindExecutable() return codes
+    Private Const SW_SHOWNORMAL As Short = 1
+
+    ' approxiamte error codes
+    Private Const SE_ERR_FNF As Short = 2 ' file not found
+    ''' <summary>
+    ''' These are Short constants compared against an Integer result. Visual Basic widens them for
+    ''' the comparison, so the mixed types do not change the outcome.
+    ''' </summary>
+    Private Const SE_ERR_PNF As Short = 3 ' path not found
+    Private Const SE_ERR_ACCESSDENIED As Short = 5 ' access denied
+    Private Const SE_ERR_OOM As Short = 8 ' out of memory
+    ''' <summary>
+    ''' This is the highest failure value ShellExecute returns, so a success test has to be "greater
+    ''' than 32" and not "32 or more".
+    ''' </summary>
+    Private Const SE_ERR_DLLNOTFOUND As Short = 32
+    Private Const SE_ERR_SHARE As Short = 26
+    Private Const SE_ERR_ASSOCINCOMPLETE As Short = 27
+    Private Const SE_ERR_DDETIMEOUT As Short = 28
+    Private Const SE_ERR_DDEFAIL As Short = 29
+    Private Const SE_ERR_DDEBUSY As Short = 30
+    Private Const SE_ERR_NOASSOC As Short = 31
+    ''' <summary>
+    ''' 11 is returned when the target is not a valid Win32 executable. It is the only code here
+    ''' without the SE_ERR_ prefix.
+    ''' </summary>
+    Private Const ERROR_BAD_FORMAT As Short = 11
+    ''' <summary>
+    ''' The A suffix selects the ANSI entry point, so every String argument is marshalled as ANSI
+    ''' text and characters outside the system code page do not survive. A result above 32 means the
+    ''' file was opened; 32 or below is one of the error codes listed above. Passing Nothing for
+    ''' lpszOp gives a null pointer, which makes the shell use the file's default verb.
+    ''' </summary>
+    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpszOp As String, ByVal lpszFile As String, ByVal lpszParams As String, ByVal lpszDir As String, ByVal FsShowCmd As Integer) As Integer  'Windows API for opening files.
+
+    ''' <summary>
+    ''' Returns the desktop window handle as an Integer, the same type ShellExecute takes for hWnd,
+    ''' so it can be used as the owner window for that call.
+    ''' </summary>
+    Private Declare Function GetDesktopWindow Lib "user32" () As Integer
+
+    Private WaitForModel As Boolean
+    ''' <summary>
+    ''' SelectedIndex on cmbType is an Integer and is -1 when nothing is selected. Storing it here
+    ''' narrows to Short, so indexes above 32767 would overflow.
+    ''' </summary>
+    Private cmbTypeLastIndex As Short
+    ''' <summary>
+    ''' The check boxes and radio buttons raise their changed events when code sets them as well as
+    ''' when the user clicks them. A flag like this lets handlers tell the two apart while values
+    ''' are filled in.
+    ''' </summary>
+    Private loading As Boolean
+    Private InProcess As Boolean  'If true then performing initial read from RCS firmware
+    ''' <summary>
+    ''' At class level Dim is Private. Because the field is named Thread, inside this class the bare
+    ''' name refers to the field, so static members of the Thread type are clearer written as
+    ''' System.Threading.Thread.
+    ''' </summary>
+    Dim Thread As System.Threading.Thread
+    ''' <summary>
+    ''' This is a field rather than a constant, so it holds 0 until something assigns it.
+    ''' Comparisons against incoming window messages only work after it has been set.
+    ''' </summary>
+    Private WM_DEVICECHANGE As Integer
+
+End Class
