@@ -6,7 +6,9 @@ Module Comm
     Public Echo2 As String
     Public outBufCtr As Integer
 
-    Declare Sub Sleep Lib "kernel32.dll" (ByVal dwMilliseconds As Integer)
+    Sub Sleep(ByVal dwMilliseconds As Integer)
+        System.Threading.Thread.Sleep(dwMilliseconds)
+    End Sub
 
     Public inbuf(65536) As Byte
     Public outBuf(65536) As Byte

@@ -1076,10 +1076,10 @@ Module Flashing_Firmware
                 frmMain.SerialPort1.DiscardInBuffer()
                 frmMain.SerialPort1.Write(txbuff1, 0, Len(tempstring))
                 i = 0
-                time = Timer
+                time = DateAndTime.Timer
                 Do Until (i >= 7 Or i8 > time + 5)
                     i = frmMain.SerialPort1.BytesToRead
-                    i8 = Timer
+                    i8 = DateAndTime.Timer
                 Loop
 
                 ReDim rxbuff(0 To i)
@@ -1106,10 +1106,10 @@ Module Flashing_Firmware
                 frmMain.SerialPort1.DiscardInBuffer()
                 frmMain.SerialPort1.Write(txbuff, 0, Len(tempstring))
                 i = 0
-                time = Timer
+                time = DateAndTime.Timer
                 Do Until (i >= 4 Or i8 > time + 5)
                     i = frmMain.SerialPort1.BytesToRead
-                    i8 = Timer
+                    i8 = DateAndTime.Timer
                 Loop
 
                 ReDim rxbuff(0 To i)
@@ -1203,7 +1203,7 @@ line10000:
         End If
 boot_loop:
         Dim Starttime As Single
-        Starttime = Timer
+        Starttime = DateAndTime.Timer
         Do
             SendChar("?", 2, 1, Echo)
             Sleep(15)
@@ -1216,7 +1216,7 @@ boot_loop:
             Else
                 Retry = 0
             End If
-        Loop Until (Retry = 4 Or Timer >= Starttime + 4.0)
+        Loop Until (Retry = 4 Or DateAndTime.Timer >= Starttime + 4.0)
 
         If Retry <> 4 Then
             Exit Function
@@ -1326,10 +1326,10 @@ boot_loop:
             'syscmd does not like to have stuff thrown at 2.5 sec (2.5 + 1 + 3 = 6.5 sec) boot duration.
             SendCommandToRadio("*04", 1, Echo, 6)
             'Now wait for serial line to reset.. DTR-DSR drop and pickup..
-            StartTime = Timer
+            StartTime = DateAndTime.Timer
             Do Until (Not Connected Or TimeOut > StartTime + 10)
                 System.Windows.Forms.Application.DoEvents()
-                TimeOut = Timer
+                TimeOut = DateAndTime.Timer
             Loop
             If TimeOut > StartTime + 10 Then
                 MsgBox("Radio Firmware did not update. Radio did not enter boot mode.", MsgBoxStyle.OkOnly, "Firmware Update Error")
@@ -1337,10 +1337,10 @@ boot_loop:
             End If
 
             'Make sure that the port is open and that the boot prompt is up?
-            StartTime = Timer
+            StartTime = DateAndTime.Timer
             Do Until (Connected Or TimeOut > StartTime + 10)
                 System.Windows.Forms.Application.DoEvents()
-                TimeOut = Timer
+                TimeOut = DateAndTime.Timer
             Loop
             If TimeOut > StartTime + 10 Then
                 MsgBox("Radio Firmware did not update. Radio did not enter boot mode.", MsgBoxStyle.OkOnly, "Firmware Update Error")
@@ -1422,10 +1422,10 @@ boot_loop:
             'syscmd does not like to have stuff thrown at 2.5 sec (2.5 + 1 + 3 = 6.5 sec) boot duration.
             SendCommandToRadio("*04", 1, Echo, 6)
             'Now wait for serial line to reset.. DTR-DSR drop and pickup..
-            StartTime = Timer
+            StartTime = DateAndTime.Timer
             Do Until (Not Connected Or TimeOut > StartTime + 10)
                 System.Windows.Forms.Application.DoEvents()
-                TimeOut = Timer
+                TimeOut = DateAndTime.Timer
             Loop
             If TimeOut > StartTime + 10 Then
                 MsgBox("Radio Firmware did not update. Radio did not enter boot mode.", MsgBoxStyle.OkOnly, "Firmware Update Error")
@@ -1433,10 +1433,10 @@ boot_loop:
             End If
 
             'Make sure that the port is open and that the boot prompt is up?
-            StartTime = Timer
+            StartTime = DateAndTime.Timer
             Do Until (Connected Or TimeOut > StartTime + 10)
                 System.Windows.Forms.Application.DoEvents()
-                TimeOut = Timer
+                TimeOut = DateAndTime.Timer
             Loop
             If TimeOut > StartTime + 10 Then
                 MsgBox("Radio Firmware did not update. Radio did not enter boot mode.", MsgBoxStyle.OkOnly, "Firmware Update Error")
@@ -1508,10 +1508,10 @@ boot_loop:
             'syscmd does not like to have stuff thrown at 2.5 sec (2.5 + 1 + 3 = 6.5 sec) boot duration.
             SendCommandToRadio("*04", 1, Echo, 6)
             'Now wait for serial line to reset.. DTR-DSR drop and pickup..
-            StartTime = Timer
+            StartTime = DateAndTime.Timer
             Do Until (frmMain.lblComStatus.Text <> "Connected" Or TimeOut > StartTime + 10)
                 System.Windows.Forms.Application.DoEvents()
-                TimeOut = Timer
+                TimeOut = DateAndTime.Timer
             Loop
             If TimeOut > StartTime + 10 Then
                 MsgBox("Radio Firmware did not update. Radio did not enter boot mode.", MsgBoxStyle.OkOnly, "Firmware Update Error")
@@ -1519,10 +1519,10 @@ boot_loop:
             End If
 
             'Make sure that the port is open and that the boot prompt is up?
-            StartTime = Timer
+            StartTime = DateAndTime.Timer
             Do Until (frmMain.lblComStatus.Text = "Connected" Or TimeOut > StartTime + 10)
                 System.Windows.Forms.Application.DoEvents()
-                TimeOut = Timer
+                TimeOut = DateAndTime.Timer
             Loop
             If TimeOut > StartTime + 10 Then
                 MsgBox("Radio Firmware did not update. Radio did not enter boot mode.", MsgBoxStyle.OkOnly, "Firmware Update Error")
@@ -1928,10 +1928,10 @@ boot_loop:
                 frmMain.SerialPort1.Write(fwbuffer, 0, &H600)
                 'Setting timeout here
                 EchoCount = 0
-                Timeout = Timer
+                Timeout = DateAndTime.Timer
                 Do Until (EchoCount >= 98 Or ErrEncountered > Timeout + 5)
                     EchoCount = frmMain.SerialPort1.BytesToRead
-                    ErrEncountered = Timer
+                    ErrEncountered = DateAndTime.Timer
                 Loop
                 If EchoCount >= 98 Then
                     EchoCount = frmMain.SerialPort1.BytesToRead
@@ -2028,10 +2028,10 @@ boot_loop:
             frmMain.SerialPort1.Write(fwbuffer, 0, &H600)
             'Setting timeout here
             EchoCount = 0
-            Timeout = Timer
+            Timeout = DateAndTime.Timer
             Do Until (EchoCount >= 98 Or ErrEncountered > Timeout + 5)
                 EchoCount = frmMain.SerialPort1.BytesToRead
-                ErrEncountered = Timer
+                ErrEncountered = DateAndTime.Timer
             Loop
             If EchoCount >= 98 Then
                 EchoCount = frmMain.SerialPort1.BytesToRead
@@ -2211,10 +2211,10 @@ line1000:
                 frmMain.SerialPort1.Write(fwbuffer, 0, &HC00)
                 'Setting timeout here
                 EchoCount = 0
-                Timeout = Timer
+                Timeout = DateAndTime.Timer
                 Do Until (EchoCount >= 194 Or ErrEncountered > Timeout + 5)
                     EchoCount = frmMain.SerialPort1.BytesToRead
-                    ErrEncountered = Timer
+                    ErrEncountered = DateAndTime.Timer
                 Loop
                 If EchoCount >= 194 Then
                     EchoCount = frmMain.SerialPort1.BytesToRead
@@ -2316,10 +2316,10 @@ line1000:
                 frmMain.SerialPort1.Write(fwbuffer, 0, &HC00)
                 'Setting timeout here
                 EchoCount = 0
-                Timeout = Timer
+                Timeout = DateAndTime.Timer
                 Do Until (EchoCount >= 194 Or ErrEncountered > Timeout + 5)
                     EchoCount = frmMain.SerialPort1.BytesToRead
-                    ErrEncountered = Timer
+                    ErrEncountered = DateAndTime.Timer
                 Loop
                 If EchoCount >= 194 Then
                     EchoCount = frmMain.SerialPort1.BytesToRead

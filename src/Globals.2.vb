@@ -114,14 +114,7 @@ Partial Module Globals
     Public AlignActiveFrame As String = ""
 
 #Region " Common Radio Config Constants"
-    Public Const NTABS3 As Integer = &H28
-    Public Const NTABS4 As Integer = &H32
 
-    Public Const EE_CallToneDuration As Integer = &H11 '17
-    Public Const EE_EFlag4 As Integer = &H1F ' 31
-    Public Const EE_ChanStruct As Integer = &H20 ' 32
-    Public Const EE_RX_QC1 As Integer = &H24 ' 36
-    Public Const EE_TX_QC1 As Integer = &H26 ' 38
 
     Public TXing As Boolean = False
 
@@ -134,9 +127,6 @@ Partial Module Globals
 #End Region
 
 #Region "Radio List"
-    Public Const RQX127MHD_MODEL = 28
-    Public Const RQX127CAHD_MODEL = 76
-    Public Const RQX427CAHD_MODEL = 77
 
     ''' <summary>
     ''' Upper bound 93 gives 94 slots, indices 0 to 93.

@@ -140,6 +140,10 @@ Partial Module Globals
     Public Compand As Byte
     Public PWR_adj As Byte
     Public ProcType As Byte
+    ' RadioList ProcType values: 5 for the KL25/KL27 radios, 6 for the CY8C6 ones.
+    Public Enum ProcessorType As Byte
+        CY8C6 = 6
+    End Enum
     Public FamilyType As Byte
     Public N_Table_Freqs As Short
     Public SevenSerEn As Boolean

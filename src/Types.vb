@@ -627,4 +627,10 @@ Module Types
 
     End Structure
 
+    ' UserPrefs.InbandSignal values (bits 4 and 5 of the options byte); 48 is selcall.
+    Public Enum InbandType As Byte
+        tTwoTone = 16
+        tDTMF = 32
+    End Enum
+
 End Module

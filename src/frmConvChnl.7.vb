@@ -48,7 +48,7 @@ Partial Friend Class frmConvChnl
             chkTxCompanding.CheckState = CType(IIf((RadioData.ChanStruct(SP, 8) And &H2) <> &H0, 1, 0), CheckState)
 
             tempDigitalMode = False
-            frmMain.chkPowerSave.CheckState = CType(IIf(UserPrefs.PSEB, 1, 0), CheckState)
+            frmMain.chkPowerSave.CheckState = CType(IIf(RadioData.UserPrefs.PSEB, 1, 0), CheckState)
             ' Auto turn off takes priority over the saved power save preference.
             If frmMain.chkAutoTurnOff.CheckState = CheckState.Checked Then
                 frmMain.chkPowerSave.Enabled = False
@@ -56,7 +56,7 @@ Partial Friend Class frmConvChnl
                 frmMain.pnlBatSlpTme.Enabled = False
             Else
                 frmMain.chkPowerSave.Enabled = True
-                frmMain.chkPowerSave.CheckState = CType(IIf(UserPrefs.PSEB, 1, 0), CheckState)
+                frmMain.chkPowerSave.CheckState = CType(IIf(RadioData.UserPrefs.PSEB, 1, 0), CheckState)
                 If frmMain.chkPowerSave.CheckState = CheckState.Checked Then
                     frmMain.pnlBatSlpTme.Enabled = True
                 End If
@@ -74,7 +74,7 @@ Partial Friend Class frmConvChnl
             rtbRXRAN.Enabled = False
         Else
             rtbRXRAN.Enabled = True
-            rtbRXRAN.Text = NXDNPrefs.RXRAN(SP)
+            rtbRXRAN.Text = RadioData.NXDNPrefs.RXRAN(SP)
         End If
         rtbRXRAN.SelectionAlignment = HorizontalAlignment.Center
         'THIS SUBROUTINE DECLARES IF THE NXDN ANALOG CHECKBOXES ARE AVAILABLE
@@ -106,7 +106,7 @@ Partial Friend Class frmConvChnl
             cmbRX_ColorCode.Enabled = False
         Else
             ' The stored colour code is used as a list position and must be within the item count.
-            cmbRX_ColorCode.SelectedIndex = DMRPrefs.RXColorCode(SP)
+            cmbRX_ColorCode.SelectedIndex = RadioData.DMRPrefs.RXColorCode(SP)
             cmbRX_ColorCode.Enabled = True
         End If
         rtbRXRAN.SelectionAlignment = HorizontalAlignment.Center
@@ -141,7 +141,7 @@ Partial Friend Class frmConvChnl
                 ' The stored ID is shown with 32768 added, so a stored 0 displays as 32768 and a
                 ' stored 32767 as 65535, the All Call ID warned about below. The result is "0"
                 ' only for a stored -32768, which is then shown as 1.
-                rtbDestID.Text = NXDNPrefs.DestID(SP) + 32768
+                rtbDestID.Text = RadioData.NXDNPrefs.DestID(SP) + 32768
                 If rtbDestID.Text = "0" Then
                     rtbDestID.Text = "1"
                 End If
@@ -149,7 +149,7 @@ Partial Friend Class frmConvChnl
         ElseIf cmbCallType.SelectedIndex = 2 Then
             rtbDestID.Enabled = True
             If (rtbDestID.Text = "") Or (rtbDestID.Text = "0") Then
-                rtbDestID.Text = NXDNPrefs.DestID(SP) + 32768
+                rtbDestID.Text = RadioData.NXDNPrefs.DestID(SP) + 32768
                 If rtbDestID.Text = "0" Then
                     rtbDestID.Text = "1"
                 End If
@@ -191,7 +191,7 @@ Partial Friend Class frmConvChnl
             rtbDMR_DestID.Enabled = True
             If (rtbDMR_DestID.Text = "") Or (rtbDMR_DestID.Text = "0") Then
                 ' The DMR destination is shown as stored, with no 32768 offset.
-                rtbDMR_DestID.Text = DMRPrefs.DestID(SP)
+                rtbDMR_DestID.Text = RadioData.DMRPrefs.DestID(SP)
                 If rtbDMR_DestID.Text = "0" Then
                     rtbDMR_DestID.Text = "1"
                 End If
@@ -199,7 +199,7 @@ Partial Friend Class frmConvChnl
         ElseIf cmbDMR_CallType.SelectedIndex = 2 Then
             rtbDMR_DestID.Enabled = True
             If rtbDMR_DestID.Text = "" Or (rtbDMR_DestID.Text = "0") Then
-                rtbDMR_DestID.Text = DMRPrefs.DestID(SP)
+                rtbDMR_DestID.Text = RadioData.DMRPrefs.DestID(SP)
                 If rtbDMR_DestID.Text = "0" Then
                     rtbDMR_DestID.Text = "1"
                 End If
@@ -231,7 +231,7 @@ Partial Friend Class frmConvChnl
                 cmbRxFrqTable.Items.Add("121 Do Not Use")
             Else
                 ' In VB, True converts to Byte 255, not 1, so dot_star_tag receives 255 or 0.
-                cmbRxFrqTable.Items.Add(frmMain.dot_star_tag(FreqTable(tempIter - 1), CType(BWTable(tempIter - 1) = True, Byte)))
+                cmbRxFrqTable.Items.Add(frmMain.dot_star_tag(RadioData.FreqTable(tempIter - 1), CType(RadioData.BWTable(tempIter - 1) = True, Byte)))
             End If
         Next
 
@@ -253,7 +253,7 @@ Partial Friend Class frmConvChnl
             rtbRXGroupVoice.Enabled = True
             ' Uses the same 32768 offset as the NXDN destination ID; a displayed "0" is blanked
             ' instead of being shown.
-            rtbRXGroupVoice.Text = NXDNPrefs.RXGroupVoice(SP) + 32768
+            rtbRXGroupVoice.Text = RadioData.NXDNPrefs.RXGroupVoice(SP) + 32768
 
             If rtbRXGroupVoice.Text = "0" Then
                 rtbRXGroupVoice.Text = ""
@@ -269,7 +269,7 @@ Partial Friend Class frmConvChnl
         If chkDMR_GroupCall.Checked = True Then
             rtbDMR_RXGroupVoice.Enabled = True
             ' DMR group IDs are shown as stored, with no offset, unlike the NXDN group ID.
-            rtbDMR_RXGroupVoice.Text = DMRPrefs.RXGroupVoice(SP)
+            rtbDMR_RXGroupVoice.Text = RadioData.DMRPrefs.RXGroupVoice(SP)
 
             If rtbDMR_RXGroupVoice.Text = "0" Then
                 rtbDMR_RXGroupVoice.Text = ""

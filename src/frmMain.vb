@@ -59,18 +59,27 @@ Partial Public Class frmMain
     ''' </summary>
     Private Const ERROR_BAD_FORMAT As Short = 11
     ''' <summary>
-    ''' The A suffix selects the ANSI entry point, so every String argument is marshalled as ANSI
-    ''' text and characters outside the system code page do not survive. A result above 32 means the
+    ''' Opens the file with the desktop's default program for it. A result above 32 means the
     ''' file was opened; 32 or below is one of the error codes listed above. Passing Nothing for
-    ''' lpszOp gives a null pointer, which makes the shell use the file's default verb.
+    ''' lpszOp opens it with the default verb.
     ''' </summary>
-    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpszOp As String, ByVal lpszFile As String, ByVal lpszParams As String, ByVal lpszDir As String, ByVal FsShowCmd As Integer) As Integer  'Windows API for opening files.
+    Private Function ShellExecute(ByVal hWnd As Integer, ByVal lpszOp As String, ByVal lpszFile As String, ByVal lpszParams As String, ByVal lpszDir As String, ByVal FsShowCmd As Integer) As Integer
+        lpszFile = lpszFile.Replace("\", IO.Path.DirectorySeparatorChar)
+        If Not IO.File.Exists(lpszFile) Then Return IIf(IO.Directory.Exists(IO.Path.GetDirectoryName(lpszFile)), SE_ERR_FNF, SE_ERR_PNF)
+        Try
+            Process.Start(New ProcessStartInfo(lpszFile, lpszParams) With {.Verb = lpszOp, .UseShellExecute = True, .WorkingDirectory = lpszDir})
+            Return 33
+        Catch ex As System.ComponentModel.Win32Exception
+            Return SE_ERR_NOASSOC
+        End Try
+    End Function
 
     ''' <summary>
-    ''' Returns the desktop window handle as an Integer, the same type ShellExecute takes for hWnd,
-    ''' so it can be used as the owner window for that call.
+    ''' The owner window for ShellExecute; 0, no window, as the desktop is none of this program's.
     ''' </summary>
-    Private Declare Function GetDesktopWindow Lib "user32" () As Integer
+    Private Function GetDesktopWindow() As Integer
+        Return 0
+    End Function
 
     Private WaitForModel As Boolean
     ''' <summary>
