@@ -1,0 +1,53 @@
+#!/usr/bin/env bash
+# ./run.sh test            builds the program and its tests and runs the tests
+# ./run.sh start           builds and starts the program with its hosts
+set -eu
+here=$(cd "$(dirname "$0")" && pwd)
+work="$here/.work"
+mkdir -p "$work"
+
+setup() {
+  local need=""
+  for p in mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils; do
+    dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
+  done
+  if [ -n "$need" ]; then
+    apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
+  fi
+  # The print host: CUPS with its PDF printer as the default.
+  pgrep -x cupsd >/dev/null || /usr/sbin/cupsd
+  for i in $(seq 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
+  lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -E 2>/dev/null
+  lpadmin -d PDF
+  # A display: Xvfb when none is set.
+  if [ -z "${DISPLAY:-}" ]; then
+    export DISPLAY=:77
+    pgrep -f "Xvfb :77" >/dev/null || (Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &)
+    sleep 1
+  fi
+  # The WMI stand-in's list of attached USB devices (stubs/System.Management).
+  export RQX_USB_DEVICES="$work/usb-devices.txt"
+  touch "$RQX_USB_DEVICES"
+  export MONO_IOMAP=all
+}
+
+case "${1:-start}" in
+  test)
+    setup
+    dotnet build "$here/tests/RQXPCPS.Tests.vbproj" -c Release -v q -nologo
+    out="$here/tests/bin/Release/net48"
+    runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)/xunit.console.exe
+    (cd "$out" && mono "$runner" RQXPCPS.Tests.dll -noappdomain -parallel none) | tee "$work/test.log"
+    total=$(grep -o 'Total: [0-9]*' "$work/test.log" | tail -1 | grep -o '[0-9]*')
+    bad=$(grep -o 'Errors: [0-9]*, Failed: [0-9]*' "$work/test.log" | tail -1 | awk '{print $2 + $4}')
+    echo "$((total - bad)) passed, $bad failed"
+    [ "$bad" = 0 ] && [ "$total" -gt 0 ]
+    ;;
+  start)
+    shift || true
+    setup
+    dotnet build "$here/src/RQXPCPS.vbproj" -c Release -v q -nologo
+    cd "$work"
+    exec mono "$here/src/bin/Release/net48/RQXPCPS.exe" "$@"
+    ;;
+esac

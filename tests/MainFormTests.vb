@@ -1,0 +1,17 @@
+<Collection("main form")>
+Public Class MainFormTests
+    Private ReadOnly main As frmMain
+
+    Public Sub New(fixture As MainForm)
+        main = fixture.Form
+    End Sub
+
+    <Fact>
+    Public Sub MainFormStartsWithTheModelList()
+        Assert.Equal("Dis-Connected", main.lblComStatus.Text)
+        Assert.Equal(48, main.cmbType.Items.Count)
+        Assert.Equal("RQX-111  VHF Callbox", main.cmbType.Items(0))
+        Assert.Equal("RQX-417DMR-HD-CANADA   UHF Callbox", main.cmbType.Items(46))
+        Assert.Equal("select model or read radio", main.cmbType.SelectedItem)
+    End Sub
+End Class
