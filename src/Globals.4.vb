@@ -35,11 +35,11 @@ Partial Module Globals
 
     Public Structure Radio2DataType
         <VBFixedString(10),
-        System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValArray,
+        System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr,
         SizeConst:=10)> Dim FileID As String
         Dim RadioType As Byte
         <VBFixedString(25),
-        System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValArray,
+        System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr,
         SizeConst:=25)> Dim ModelName As String
         Dim fwrev As Single
         ''' <summary>
@@ -54,7 +54,7 @@ Partial Module Globals
     'version 3 code plug file format: dynamically resize later
     Public Structure Radio3DataType
         <VBFixedString(10),
-        System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValArray,
+        System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr,
         SizeConst:=10)> Dim FileID As String
         Dim RadioType As Byte
         ''' <summary>
@@ -62,7 +62,7 @@ Partial Module Globals
         ''' cannot be read with the same layout.
         ''' </summary>
         <VBFixedString(18),
-        System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValArray,
+        System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr,
         SizeConst:=18)> Dim ModelName As String
         Dim fwrev As Single
         <VBFixedArray(12)> Dim Future() As Byte
@@ -77,7 +77,7 @@ Partial Module Globals
     'voice message file format
     Public Structure AudioDataType
         <VBFixedString(10),
-        System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValArray,
+        System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr,
         SizeConst:=10)> Dim FileID As String
         Dim MessagesRecorded As Byte
         Dim MessagesEnabled As Byte
