@@ -36,8 +36,9 @@ case "${1:-start}" in
     setup
     dotnet build "$here/tests/RQXPCPS.Tests.vbproj" -c Release -v q -nologo
     out="$here/tests/bin/Release/net48"
-    runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)/xunit.console.exe
-    (cd "$out" && mono "$runner" RQXPCPS.Tests.dll -noappdomain -parallel none) | tee "$work/test.log"
+    # The runner sits beside the tests, so Application.StartupPath is the program's folder.
+    cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out"
+    (cd "$out" && mono xunit.console.exe RQXPCPS.Tests.dll -noappdomain -parallel none) | tee "$work/test.log"
     total=$(grep -o 'Total: [0-9]*' "$work/test.log" | tail -1 | grep -o '[0-9]*')
     bad=$(grep -o 'Errors: [0-9]*, Failed: [0-9]*' "$work/test.log" | tail -1 | awk '{print $2 + $4}')
     echo "$((total - bad)) passed, $bad failed"

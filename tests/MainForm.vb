@@ -1,14 +1,78 @@
-' The main form, created through My.Application's forms and shown as the program starts it,
-' shared by the tests of the "main form" collection.
+Imports System.Reflection
+Imports System.Threading
+
+' The main form, created through My.Application's forms and shown as the program starts it, on
+' a thread of its own that runs the message loop; the tests of the "main form" collection run
+' their steps on that thread, as the program's menus and buttons run.
 Public Class MainForm
     Implements IDisposable
 
-    Public ReadOnly Form As frmMain = Global.RQX_PCPS.My.MyProject.Forms.frmMain
+    Public Form As frmMain
 
     Public Sub New()
-        Form.Show()
-        Application.DoEvents()
+        Dim ready As New ManualResetEvent(False)
+        Dim ui As New Thread(Sub()
+                                 Form = Global.RQX_PCPS.My.MyProject.Forms.frmMain
+                                 Form.Show()
+                                 ready.Set()
+                                 Application.Run()
+                             End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        ready.WaitOne()
     End Sub
+
+    ' Runs the steps on the form's thread. What opens modally meanwhile is handled: a message box
+    ' is recorded ("caption: text") and answered with answer, another window goes to onForm, or
+    ' is cancelled when there is none. Returns the message boxes seen.
+    Public Function Run(steps As Action, Optional onForm As Action(Of Form) = Nothing, Optional answer As DialogResult = DialogResult.OK) As List(Of String)
+        Dim seen As New List(Of String)
+        Form.Invoke(Sub()
+                        Dim handled As New HashSet(Of Form)
+                        Dim poll As New Windows.Forms.Timer With {.Interval = 100}
+                        AddHandler poll.Tick, Sub()
+                                                  For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                                      If Not f.Modal OrElse Not handled.Add(f) Then Continue For
+                                                      Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                      If text IsNot Nothing Then
+                                                          seen.Add(f.Text & ": " & CStr(text.GetValue(f)))
+                                                          f.DialogResult = answer
+                                                      ElseIf onForm IsNot Nothing Then
+                                                          onForm(f)
+                                                      Else
+                                                          f.DialogResult = DialogResult.Cancel
+                                                      End If
+                                                  Next
+                                              End Sub
+                        poll.Start()
+                        Try
+                            steps()
+                        Finally
+                            poll.Dispose()
+                        End Try
+                    End Sub)
+        Return seen
+    End Function
+
+    ' An onForm that answers a file dialog with path (or cancels it with Nothing).
+    Public Shared Function FileChoice(path As String) As Action(Of Form)
+        Return Sub(f)
+                   If path Is Nothing Then f.DialogResult = DialogResult.Cancel : Return
+                   Dim controls = AllControls(f)
+                   controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   controls.OfType(Of Button)().First(Function(b) b.Text.Contains("Open") OrElse b.Text.Contains("Save")).PerformClick()
+               End Sub
+    End Function
+
+    Public Shared Function AllControls(parent As Control) As List(Of Control)
+        Dim all As New List(Of Control)
+        For Each c As Control In parent.Controls
+            all.Add(c)
+            all.AddRange(AllControls(c))
+        Next
+        Return all
+    End Function
 
     ' As frmMain_FormClosing does without a cable: stops the cable search.
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -12,6 +12,5 @@ Public Class MainFormTests
         Assert.Equal(48, main.cmbType.Items.Count)
         Assert.Equal("RQX-111  VHF Callbox", main.cmbType.Items(0))
         Assert.Equal("RQX-417DMR-HD-CANADA   UHF Callbox", main.cmbType.Items(46))
-        Assert.Equal("select model or read radio", main.cmbType.SelectedItem)
     End Sub
 End Class

@@ -1,0 +1,62 @@
+Imports System.IO
+
+<Collection("main form")>
+Public Class FileAndEditTests
+    Private ReadOnly main As MainForm
+    Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "rqx-tests")
+
+    Public Sub New(fixture As MainForm)
+        main = fixture
+        Directory.CreateDirectory(folder)
+    End Sub
+
+    ' Chooses the model on that row of the Model list, as a user picks it, from the placeholder.
+    Private Function ChooseModel(row As Integer) As List(Of String)
+        Return main.Run(Sub()
+                            main.Form.cmbType.SelectedIndex = main.Form.cmbType.Items.Count - 1
+                            main.Form.cmbType.SelectedIndex = row
+                        End Sub)
+    End Function
+
+    <Fact>
+    Public Sub ChoosingAModelFillsItsDefaults()
+        Assert.Empty(ChooseModel(6))
+        Assert.Equal("RQX-411", ModelName)
+        Assert.Equal("30", main.Form.rtbResetTime.Text)
+        Assert.True(main.Form.mfileSave.Enabled)
+        Assert.True(main.Form.mEdit_Frequency.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub SaveThenOpenKeepsTheEditedFields()
+        Dim file = Path.Combine(folder, "saved.rdf")
+        ChooseModel(6)
+        main.Run(Sub()
+                     main.Form.rtbCustID.Text = "GATE 7"
+                     main.Form.rtbResetTime.Text = "45"
+                     main.Form.chkTxInhibit.Checked = True
+                     main.Form.mfileSave.PerformClick()
+                 End Sub, MainForm.FileChoice(file))
+        Assert.True(IO.File.Exists(file))
+        ChooseModel(0)
+        Assert.Equal("", main.Form.rtbCustID.Text)
+        Dim messages = main.Run(Sub() main.Form.mfileOpen.PerformClick(), MainForm.FileChoice(file))
+        Assert.Empty(messages)
+        Assert.Equal("RQX-411", ModelName)
+        Assert.Equal("GATE 7", main.Form.rtbCustID.Text)
+        Assert.Equal("45", main.Form.rtbResetTime.Text)
+        Assert.True(main.Form.chkTxInhibit.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub OpenRefusesAFileThatIsNoSettingsFileAndCancelSaysNothing()
+        Dim file = Path.Combine(folder, "notes.rdf")
+        IO.File.WriteAllText(file, "shopping list")
+        ChooseModel(6)
+        Dim messages = main.Run(Sub() main.Form.mfileOpen.PerformClick(), MainForm.FileChoice(file))
+        Assert.Equal({"Invalid Data File: This doesn't appear to be a valid Radio data file...Please try again.",
+                      "File System Error: Error reading data file..."}, messages)
+        Assert.Empty(main.Run(Sub() main.Form.mfileOpen.PerformClick(), MainForm.FileChoice(Nothing)))
+        Assert.Empty(main.Run(Sub() main.Form.mfileSave.PerformClick(), MainForm.FileChoice(Nothing)))
+    End Sub
+End Class
