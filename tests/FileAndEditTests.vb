@@ -7,6 +7,7 @@ Public Class FileAndEditTests
 
     Public Sub New(fixture As MainForm)
         main = fixture
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
         Directory.CreateDirectory(folder)
     End Sub
 

@@ -39,7 +39,7 @@ Public Class MainForm
                                                           seen.Add(f.Text & ": " & CStr(text.GetValue(f)))
                                                           f.DialogResult = answer
                                                       ElseIf onForm IsNot Nothing Then
-                                                          onForm(f)
+                                                          f.BeginInvoke(onForm, f)
                                                       Else
                                                           f.DialogResult = DialogResult.Cancel
                                                       End If
