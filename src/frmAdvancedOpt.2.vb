@@ -209,15 +209,15 @@ Partial Friend Class frmAdvancedOpt
 		' On success the edited record replaces RadioData before the form is disposed.
 		If CommitPQCFormData() Then
 			RadioData = Temp_RadioData
-			Me.Dispose()
+			Me.Close()
 		Else
 			' Reached when the commit fails; rtn holds the user's choice.
 			Select Case rtn
 				Case DialogResult.Abort
-					Me.Dispose()
+					Me.Close()
 				Case DialogResult.Ignore
 					RadioData = Temp_RadioData
-					Me.Dispose()
+					Me.Close()
 			End Select
 		End If
 	End Sub

@@ -13,16 +13,16 @@ Partial Friend Class frmConvChnl
 			' Cancel closes without CommitConvData, so every edit made on this screen is dropped.
 			' OK leaves the form open with the values unchanged.
 			If result = MsgBoxResult.Cancel Then
-				Me.Dispose()
+				Me.Close()
 				Exit Sub
 			Else
 				Exit Sub
 			End If
 		Else
-			' The data is committed before Dispose, while the controls still hold the entered
+			' The data is committed before Close disposes the form, while the controls still hold the entered
 			' values.
 			Call CommitConvData()
-			Me.Dispose()
+			Me.Close()
 		End If
 
 	End Sub

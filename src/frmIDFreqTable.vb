@@ -34,7 +34,7 @@ Friend Class frmIDFreqTable
 			RadioData.IDCodeTable.IDDelay = CSng(rtbLeadDelay.Text)
 		End If
 		RadioData.IDCodeTable.IDDuration = CSng(rtbToneDuration.Text)
-		Dispose()
+		Close()
     End Sub
 	
     Private Sub cmdReset_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdReset.Click

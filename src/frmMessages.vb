@@ -7,7 +7,7 @@ Public Class frmMessages
         If Not CommitMessageFormData() Then
             MsgBox("Error saving form data...", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Form System Error")
         End If
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 

@@ -60,4 +60,14 @@ Public Class FileAndEditTests
         Assert.Empty(main.Run(Sub() main.Form.mfileOpen.PerformClick(), MainForm.FileChoice(Nothing)))
         Assert.Empty(main.Run(Sub() main.Form.mfileSave.PerformClick(), MainForm.FileChoice(Nothing)))
     End Sub
+
+    <Fact>
+    Public Sub AutoReadOnProgramStartTogglesAndWritesTheIniFile()
+        Dim ini = Path.Combine(CStr(AppPath).Replace("\", "/"), "rcps.ini")
+        If IO.File.Exists(ini) Then IO.File.Delete(ini)
+        Dim before = main.Form.AutoRead.Checked
+        main.Run(Sub() main.Form.AutoRead.PerformClick())
+        Assert.NotEqual(before, main.Form.AutoRead.Checked)
+        Assert.Contains(ModelName, Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(ini)))
+    End Sub
 End Class
