@@ -70,4 +70,21 @@ Public Class FileAndEditTests
         Assert.NotEqual(before, main.Form.AutoRead.Checked)
         Assert.Contains(ModelName, Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(ini)))
     End Sub
+
+    <Fact>
+    Public Sub OpenFileSaveAsConvertsASettingsFile()
+        Dim source = Path.Combine(folder, "old.rdf"), target = Path.Combine(folder, "new.rdf")
+        ChooseModel(6)
+        main.Run(Sub()
+                     main.Form.rtbCustID.Text = "OLD FILE"
+                     main.Form.mfileSave.PerformClick()
+                 End Sub, MainForm.FileChoice(source))
+        ChooseModel(0)
+        Dim answers As New Queue(Of Action(Of Form))({MainForm.FileChoice(source), MainForm.FileChoice(target)})
+        Dim messages = main.Run(Sub() main.Form.GetType().GetMethod("OpenFileSaveAsToolStripMenuItem_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.Form, {main.Form.OpenFileSaveAsToolStripMenuItem, EventArgs.Empty}),
+                                Sub(f) answers.Dequeue()(f))
+        Assert.Empty(messages)
+        Assert.Equal(IO.File.ReadAllBytes(source).Skip(60).Take(200), IO.File.ReadAllBytes(target).Skip(60).Take(200))
+        Assert.Equal("OLD FILE", main.Form.rtbCustID.Text)
+    End Sub
 End Class
