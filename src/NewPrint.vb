@@ -59,6 +59,9 @@ Module NewPrint
             ' A zoom of 1 shows the preview at 100%.
             PrintPreviewDialog1.PrintPreviewControl.Zoom = (1)
             PrintPreviewDialog1.ShowDialog()
+            ' The preview leaves its own print controller on the document; Print goes to the
+            ' printer again.
+            PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New Printing.StandardPrintController)
         Catch ex As Exception
             MsgBox("An error occurred while trying to load the document for Print Preview. Make sure you currently have access to a printer. A printer must be connected and accessible for Print Preview to work.", , frmMain.Text)
         End Try
@@ -631,7 +634,14 @@ Module NewPrint
         Dim format As New StringFormat(StringFormatFlags.LineLimit)
         ' Mid is 1-based, so j + 1 is the first character not yet printed. MeasureString uses the
         ' same font, size and format as DrawString so that its count matches what is drawn.
-        e.Graphics.MeasureString(Mid(PBox.Text, j + 1), Printfont, New SizeF(PrintWidth, PrintHeight), format, CharFit, LineFit)
+        ' Measured on a page of the printer's resolution (hundredths of an inch): under Mono the
+        ' printer's own Graphics counts every character as fitted.
+        Using page As New Bitmap(1, 1)
+            page.SetResolution(100, 100)
+            Using measure As Graphics = Graphics.FromImage(page)
+                measure.MeasureString(Mid(PBox.Text, j + 1), Printfont, New SizeF(PrintWidth, PrintHeight), format, CharFit, LineFit)
+            End Using
+        End Using
         e.Graphics.DrawString(Mid(PBox.Text, j + 1), Printfont, Brushes.Black, rectPrintingArea, format)
         ' Collect how many characters have been printed so far.
         j += CharFit

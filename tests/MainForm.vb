@@ -33,13 +33,20 @@ Public Class MainForm
                         Dim poll As New Windows.Forms.Timer With {.Interval = 100}
                         AddHandler poll.Tick, Sub()
                                                   For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-                                                      If Not f.Modal OrElse Not handled.Add(f) Then Continue For
+                                                      If Not f.Modal OrElse Not f.Visible OrElse Not handled.Add(f) Then Continue For
                                                       Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                                       If text IsNot Nothing Then
                                                           seen.Add(f.Text & ": " & CStr(text.GetValue(f)))
                                                           f.DialogResult = answer
                                                       ElseIf onForm IsNot Nothing Then
-                                                          f.BeginInvoke(onForm, f)
+                                                          f.BeginInvoke(Sub()
+                                                                            Try
+                                                                                onForm(f)
+                                                                            Catch ex As Exception
+                                                                                seen.Add("test error: " & f.GetType().Name & " " & f.Text & " [" & String.Join(",", AllControls(f).Select(Function(c) c.GetType().Name & ":" & c.Text)) & "] " & ex.Message)
+                                                                                f.DialogResult = DialogResult.Cancel
+                                                                            End Try
+                                                                        End Sub)
                                                       Else
                                                           f.DialogResult = DialogResult.Cancel
                                                       End If
@@ -77,6 +84,7 @@ Public Class MainForm
     ' As frmMain_FormClosing does without a cable: stops the cable search.
     Public Sub Dispose() Implements IDisposable.Dispose
         CurrComPort = -1
+        Form.Invoke(Sub() Application.ExitThread())
     End Sub
 End Class
 
