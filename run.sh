@@ -8,7 +8,7 @@ mkdir -p "$work"
 
 setup() {
   local need=""
-  for p in mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils; do
+  for p in mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils xdg-utils mupdf; do
     dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
   done
   if [ -n "$need" ]; then
@@ -38,7 +38,9 @@ case "${1:-start}" in
     out="$here/tests/bin/Release/net48"
     # The runner sits beside the tests, so Application.StartupPath is the program's folder.
     cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out"
-    (cd "$out" && mono xunit.console.exe RQXPCPS.Tests.dll -noappdomain -parallel none) | tee "$work/test.log"
+    # Into a file, not a pipe: a viewer the tests open keeps the output open.
+    (cd "$out" && mono xunit.console.exe RQXPCPS.Tests.dll -noappdomain -parallel none > "$work/test.log" 2>&1) || true
+    cat "$work/test.log"
     total=$(grep -o 'Total: [0-9]*' "$work/test.log" | tail -1 | grep -o '[0-9]*')
     bad=$(grep -o 'Errors: [0-9]*, Failed: [0-9]*' "$work/test.log" | tail -1 | awk '{print $2 + $4}')
     echo "$((total - bad)) passed, $bad failed"

@@ -59,19 +59,30 @@ Partial Public Class frmMain
     ''' </summary>
     Private Const ERROR_BAD_FORMAT As Short = 11
     ''' <summary>
-    ''' Opens the file with the desktop's default program for it. A result above 32 means the
-    ''' file was opened; 32 or below is one of the error codes listed above. Passing Nothing for
-    ''' lpszOp opens it with the default verb.
+    ''' Opens the file with the desktop's default program for it (the shell's on Windows, the one
+    ''' xdg-mime names elsewhere). A result above 32 means the file was opened; 32 or below is one
+    ''' of the error codes listed above.
     ''' </summary>
     Private Function ShellExecute(ByVal hWnd As Integer, ByVal lpszOp As String, ByVal lpszFile As String, ByVal lpszParams As String, ByVal lpszDir As String, ByVal FsShowCmd As Integer) As Integer
         lpszFile = lpszFile.Replace("\", IO.Path.DirectorySeparatorChar)
         If Not IO.File.Exists(lpszFile) Then Return IIf(IO.Directory.Exists(IO.Path.GetDirectoryName(lpszFile)), SE_ERR_FNF, SE_ERR_PNF)
         Try
-            Process.Start(New ProcessStartInfo(lpszFile, lpszParams) With {.Verb = lpszOp, .UseShellExecute = True, .WorkingDirectory = lpszDir})
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+                Process.Start(New ProcessStartInfo(lpszFile, lpszParams) With {.Verb = lpszOp, .UseShellExecute = True, .WorkingDirectory = lpszDir})
+            Else
+                If XdgMime("query default " & XdgMime("query filetype """ & lpszFile & """")) = "" Then Return SE_ERR_NOASSOC
+                Process.Start("xdg-open", """" & lpszFile & """")
+            End If
             Return 33
         Catch ex As System.ComponentModel.Win32Exception
             Return SE_ERR_NOASSOC
         End Try
+    End Function
+
+    Private Function XdgMime(ByVal args As String) As String
+        Dim query As Process = Process.Start(New ProcessStartInfo("xdg-mime", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        XdgMime = query.StandardOutput.ReadToEnd().Trim()
+        query.WaitForExit()
     End Function
 
     ''' <summary>
