@@ -1,6 +1,8 @@
 #!/usr/bin/env bash
 # ./run.sh test            builds the program and its tests and runs the tests
 # ./run.sh start           builds and starts the program with its hosts
+# ./run.sh start --radio RQX-411 [--password P]
+#                          the same with a radio stand-in on the cable (COM7)
 set -eu
 here=$(cd "$(dirname "$0")" && pwd)
 work="$here/.work"
@@ -8,7 +10,7 @@ mkdir -p "$work"
 
 setup() {
   local need=""
-  for p in mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils xdg-utils mupdf; do
+  for p in mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils xdg-utils mupdf socat; do
     dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
   done
   if [ -n "$need" ]; then
@@ -29,6 +31,10 @@ setup() {
   export RQX_USB_DEVICES="$work/usb-devices.txt"
   touch "$RQX_USB_DEVICES"
   export MONO_IOMAP=all
+  # Mono sets a serial port's modem lines with an ioctl a pseudo-terminal refuses; on a pty that
+  # step becomes a no-op (isatty), all else as in Mono's own config.
+  sed 's|<configuration>|&\n<dllmap dll="MonoPosixHelper" os="!windows"><dllentry dll="libc.so.6" name="set_signal" target="isatty"/></dllmap>|' /etc/mono/config > "$work/mono-config"
+  export MONO_CONFIG="$work/mono-config"
 }
 
 case "${1:-start}" in
@@ -49,8 +55,14 @@ case "${1:-start}" in
   start)
     shift || true
     setup
-    dotnet build "$here/src/RQXPCPS.vbproj" -c Release -v q -nologo
+    dotnet build "$here/stubs/RadioStandIn/RadioStandIn.vbproj" -c Release -v q -nologo
     cd "$work"
-    exec mono "$here/src/bin/Release/net48/RQXPCPS.exe" "$@"
+    if [ "${1:-}" = "--radio" ]; then
+      socat pty,raw,echo=0,link=COM7 pty,raw,echo=0,link=radio7 & socat=$!
+      sleep 1
+      mono "$here/stubs/RadioStandIn/bin/Release/net48/RadioStandIn.exe" radio7 7 "$2" "${@:3}" & radio=$!
+      trap 'kill $radio; sleep 1; kill $socat' EXIT
+    fi
+    mono "$here/src/bin/Release/net48/RQXPCPS.exe"
     ;;
 esac

@@ -1,0 +1,173 @@
+' Radio stand-in: plays a two-way radio on the far end of the USB serial cable, for trying and
+' testing the program without one. It opens the radio's end of a pseudo-terminal pair (socat
+' makes it; the program opens the other end as COM<n>), lists its cable in the WMI stand-in's
+' device list while it runs, keeps a memory image built for the model it is started as, and
+' answers the commands the program's Comm code sends as that code expects.
+'
+'   mono RadioStandIn.exe <radio end> <n of COM<n>> <model, as in the Model list> [--password P]
+Imports System.IO
+Imports System.Text
+Imports Mono.Unix
+Imports Mono.Unix.Native
+
+Module RadioStandIn
+    Private port As UnixStream
+    Private cable As String
+    Private ReadOnly image(1023) As Byte
+    Private radio As RadioListItemType
+    Private command As String            ' what followed "*" while a command is incomplete
+    Private writeAt As Integer = -1      ' the next address written in write mode ("*02aaaa")
+    Private highNibble As Integer = -1
+
+    Sub Main(ByVal args() As String)
+        Dim password = If(Array.IndexOf(args, "--password") > 0, args(Array.IndexOf(args, "--password") + 1), "")
+        LoadRadioList()
+        radio = RadioList.Where(Function(r) r.Name IsNot Nothing AndAlso RTrim(r.Name) = args(2)).OrderByDescending(Function(r) r.fwrev).First()
+        BuildImage(password)
+        ' The radio's end of the line passes bytes as they are, and echoes nothing by itself.
+        Process.Start("stty", "-F " & args(0) & " raw -echo").WaitForExit()
+        port = New UnixStream(Syscall.open(args(0), OpenFlags.O_RDWR))
+        cable = "USB\VID_0425&PID_041C\RQX" & args(1) & " USB Serial Port (COM" & args(1) & ")"
+        File.AppendAllText(DeviceList, cable & vbLf)
+        Dim stopper As New Threading.Thread(Sub()
+                                                UnixSignal.WaitAny({New UnixSignal(Signum.SIGTERM), New UnixSignal(Signum.SIGINT)})
+                                                Unplug()
+                                            End Sub)
+        stopper.IsBackground = True
+        stopper.Start()
+        Console.WriteLine("radio " & args(2) & " on COM" & args(1))
+        Do
+            Dim b = port.ReadByte()
+            If b < 0 Then Exit Do
+            Answer(ChrW(b))
+        Loop
+        Unplug()
+    End Sub
+
+    Private ReadOnly Property DeviceList As String
+        Get
+            Return Environment.GetEnvironmentVariable("RQX_USB_DEVICES")
+        End Get
+    End Property
+
+    ' Takes the cable out of the device list and stops.
+    Private Sub Unplug()
+        File.WriteAllLines(DeviceList, File.ReadAllLines(DeviceList).Where(Function(l) l <> cable))
+        Environment.Exit(0)
+    End Sub
+
+    ' The image a new radio of the model holds: plain factory settings, its identity, band and
+    ' alignment, laid out as InBuftoRadioData and ParseAlignmentInBuf read them.
+    Private Sub BuildImage(ByVal password As String)
+        Dim vhf = radio.Band = 1
+        Dim code = Function(mhz As Double) CInt(mhz * If(vhf, 400, 160)) - 47616
+        Dim put16 = Sub(at As Integer, value As Integer)
+                        image(at) = value >> 8 : image(at + 1) = value And 255
+                    End Sub
+        Dim settings = {64, 30, 5, 60, 32, 30, 128, 128, 10, 32}  ' bytes 8 to 17
+        For i = 8 To 17 : image(i) = settings(i - 8) : Next
+        put16(32, code(If(vhf, 151.055, 462.15))) : put16(34, code(If(vhf, 151.055, 462.15)))
+        image(40) = &H20
+        For i = 0 To 8
+            image(187 + i) = If(i < password.Length, AscW(password(i)), 255)
+        Next
+        image(196) = 32 : image(197) = 32 : image(198) = 32
+        image(210) = 3
+        If radio.NXDN Then
+            put16(319, &H8001) : image(321) = 2
+            For Each at In {324, 326, 328, 330} : put16(at, &H8000) : Next
+        End If
+        image(800) = 10 : image(801) = 3
+        For i = 832 To 895 : image(i) = 128 : Next
+        image(896) = radio.ModelInfo
+        Encoding.ASCII.GetBytes("FCC1234SIM0000001").CopyTo(image, 900)
+        put16(917, code(If(vhf, 150, 450))) : put16(919, code(If(vhf, 174, 470))) : put16(921, code(If(vhf, 162, 460)))
+        image(923) = 26 : image(924) = 50
+        Dim tones = {330.5, 569.1, 349, 600.9, 368.5, 634.5, 389, 669.9, 410.8, 707.3, 433.7, 746.8, 457.9, 788.5, 483.5, 832.5, 510.5, 879}
+        For j = 0 To 8
+            image(960 + j * 7) = 5
+            put16(961 + j * 7, CInt(3000000 / tones(2 * j))) : image(963 + j * 7) = 32
+            put16(964 + j * 7, CInt(3000000 / tones(2 * j + 1))) : image(966 + j * 7) = 32
+        Next
+    End Sub
+
+    Private Sub Send(ByVal reply As String)
+        Dim bytes = reply.Select(Function(c) CByte(AscW(c))).ToArray()
+        port.Write(bytes, 0, bytes.Length)
+        port.Flush()
+    End Sub
+
+    ' Every character is echoed twice, as the program's SendChar and SendCmd expect, but for the
+    ' one that completes a command, which gets the command's answer.
+    Private Sub Answer(ByVal c As Char)
+        If command IsNot Nothing Then
+            command &= c
+            Dim reply = Complete(command)
+            If reply Is Nothing Then
+                Send(c & c)
+            Else
+                command = Nothing
+                Send(reply)
+            End If
+            Return
+        End If
+        Select Case c
+            Case "*"c
+                command = ""
+                writeAt = -1
+            Case vbCr(0), vbLf(0)
+                writeAt = -1
+                If c = vbCr Then Send(vbCr & vbCr)
+                c = vbLf(0)
+            Case Else
+                If writeAt >= 0 AndAlso Uri.IsHexDigit(c) Then
+                    If highNibble < 0 Then
+                        highNibble = Convert.ToInt32(c.ToString(), 16)
+                    Else
+                        image(writeAt) = highNibble * 16 + Convert.ToInt32(c.ToString(), 16)
+                        writeAt = (writeAt + 1) Mod image.Length
+                        highNibble = -1
+                    End If
+                End If
+        End Select
+        Send(c & c)
+    End Sub
+
+    ' The answer to a command once its last character is in ("*" and two digits, then its
+    ' arguments), or Nothing while more is to come.
+    Private Function Complete(ByVal cmd As String) As String
+        Dim last = cmd(cmd.Length - 1), echo = last & last
+        If cmd.Length < 2 Then Return Nothing
+        Select Case cmd.Substring(0, 2)
+            Case "00" ' leave programming mode
+                Return echo & "RESET " & vbCrLf
+            Case "02" ' write from an address
+                If cmd.Length < 6 Then Return Nothing
+                writeAt = Convert.ToInt32(cmd.Substring(2, 4), 16) Mod image.Length
+                highNibble = -1
+                Return echo
+            Case "03" ' read two bytes at an address
+                If cmd.Length < 6 Then Return Nothing
+                Dim at = Convert.ToInt32(cmd.Substring(2, 4), 16) Mod image.Length
+                Return echo & ":" & image(at).ToString("X2") & image((at + 1) Mod image.Length).ToString("X2") & vbCrLf
+            Case "06" ' firmware revision
+                Return echo & Format(Math.Round((radio.fwrev - Int(radio.fwrev)) * 100), "00") & vbCrLf
+            Case "07" ' memory map number and model
+                Dim memMap = If(radio.RadioType = 43, "0B", radio.RadioType.ToString("00"))
+                Return echo & memMap & radio.ModelInfo.ToString("X2") & vbCrLf
+            Case "08" ' the whole memory image and its checksum
+                Dim sum = image.Sum(Function(b) CInt(b)) Mod 256
+                Return echo & New String(image.Select(Function(b) ChrW(b)).ToArray()) & ChrW(sum) & vbCrLf
+            Case "67" ' digital board firmware revision
+                Return echo & "01" & vbCrLf
+            Case "77" ' tune a channel
+                If cmd.Length < 4 Then Return Nothing
+                Return echo & vbCrLf
+            Case "91" ' transmitter on or off
+                If cmd.Length < 3 Then Return Nothing
+                Return echo & vbCr
+            Case Else
+                Return echo
+        End Select
+    End Function
+End Module
