@@ -41,6 +41,7 @@ case "${1:-start}" in
   test)
     setup
     dotnet build "$here/tests/RQXPCPS.Tests.vbproj" -c Release -v q -nologo
+    dotnet build "$here/stubs/RadioStandIn/RadioStandIn.vbproj" -c Release -v q -nologo
     out="$here/tests/bin/Release/net48"
     # The runner sits beside the tests, so Application.StartupPath is the program's folder.
     cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out"

@@ -1,0 +1,27 @@
+Imports System.IO
+
+' The radio stand-in (stubs/RadioStandIn) on the cable: socat joins ./COM7, which the program
+' opens, to the radio's end; the stand-in is started as the model a test wants.
+Public Class Radio
+    Private Shared socat As Process
+    Private Shared standIn As Process
+
+    Public Shared Sub Start(model As String, Optional options As String = "")
+        [Stop]()
+        If socat Is Nothing Then
+            socat = Process.Start("socat", "pty,raw,echo=0,link=COM7 pty,raw,echo=0,link=radio7")
+            Threading.Thread.Sleep(1000)
+        End If
+        Dim exe = Path.Combine(Application.StartupPath, "..", "..", "..", "..", "stubs", "RadioStandIn", "bin", "Release", "net48", "RadioStandIn.exe")
+        standIn = Process.Start(New ProcessStartInfo("mono", """" & exe & """ radio7 7 " & model & " " & options) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        standIn.StandardOutput.ReadLine() ' "radio <model> on COM7" once it listens
+    End Sub
+
+    ' The radio stops answering (its cable stays).
+    Public Shared Sub [Stop]()
+        If standIn Is Nothing Then Return
+        Process.Start("kill", standIn.Id.ToString()).WaitForExit()
+        standIn.WaitForExit()
+        standIn = Nothing
+    End Sub
+End Class
