@@ -39,4 +39,42 @@ Public Class RadioTests
         Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
         Assert.Equal("LOBBY", main.Form.rtbCustID.Text)
     End Sub
+
+    <Fact>
+    Public Sub ProgrammingDataOfAnotherModelIsRefused()
+        Plug("RQX-417")
+        Dim settings = Path.Combine(Application.StartupPath, "RQX-411_default.rdf")
+        Assert.Empty(main.Run(Sub() main.Form.mfileOpen.PerformClick(), MainForm.FileChoice(settings)))
+        Assert.Equal({"Radio Programming Error!: Warning! RQX-411 cannot be programmed into RQX-417"}, main.Run(Sub() main.Form.mradioProgram.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub ARadioThatDoesNotAnswerIsNotCommunicating()
+        Plug("RQX-411")
+        Radio.Stop()
+        Dim messages = main.Run(Sub() main.Form.mradioRead.PerformClick())
+        Assert.Single(messages)
+        Assert.Contains("Radio is not communicating.", messages(0))
+    End Sub
+
+    <Fact>
+    Public Sub ARadioWithAPasswordAsksForItAndRefusesAWrongOne()
+        LastPW = ""
+        Plug("RQX-417", "--password 4711")
+        main.Run(Sub() main.Form.rtbCustID.Text = "BEFORE")
+        Assert.Equal({"Bad Password!: The Password is incorrect for this radio!"}, main.Run(Sub() main.Form.mradioRead.PerformClick(), Ask("0000")))
+        Assert.Equal("BEFORE", main.Form.rtbCustID.Text)
+        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick(), Ask("4711")))
+        Assert.Equal("", main.Form.rtbCustID.Text)
+        Assert.Equal("4711", RadioData.Hidden.Password)
+    End Sub
+
+    ' Answers the password dialog with typed.
+    Private Shared Function Ask(typed As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim dialog = DirectCast(f, diaPassword)
+                   dialog.PasswordTextBox.Text = typed
+                   dialog.OK.PerformClick()
+               End Sub
+    End Function
 End Class
