@@ -18,6 +18,7 @@ Module RadioStandIn
     Private command As String            ' what followed "*" while a command is incomplete
     Private writeAt As Integer = -1      ' the next address written in write mode ("*02aaaa")
     Private highNibble As Integer = -1
+    Private adjusting As Boolean         ' taking live alignment values ("*13", "*16", ...)
 
     Sub Main(ByVal args() As String)
         Dim password = If(Array.IndexOf(args, "--password") > 0, args(Array.IndexOf(args, "--password") + 1), "")
@@ -115,12 +116,23 @@ Module RadioStandIn
             Case "*"c
                 command = ""
                 writeAt = -1
+                adjusting = False
             Case vbCr(0), vbLf(0)
                 writeAt = -1
+                adjusting = False
                 If c = vbCr Then Send(vbCr & vbCr)
                 c = vbLf(0)
             Case Else
-                If writeAt >= 0 AndAlso Uri.IsHexDigit(c) Then
+                If adjusting AndAlso Uri.IsHexDigit(c) Then
+                    ' A live value goes to the transmitter as it comes, and is not stored.
+                    If highNibble < 0 Then
+                        highNibble = Convert.ToInt32(c.ToString(), 16)
+                    Else
+                        Send(c & c & (highNibble * 16 + Convert.ToInt32(c.ToString(), 16)).ToString("X2") & vbCrLf)
+                        highNibble = -1
+                        Return
+                    End If
+                ElseIf writeAt >= 0 AndAlso Uri.IsHexDigit(c) Then
                     If highNibble < 0 Then
                         highNibble = Convert.ToInt32(c.ToString(), 16)
                     Else
@@ -162,6 +174,13 @@ Module RadioStandIn
                 Return echo & "01" & vbCrLf
             Case "77" ' tune a channel
                 If cmd.Length < 4 Then Return Nothing
+                Return echo & vbCrLf
+            Case "13", "14", "16", "17", "53", "66", "68" ' transmit for an alignment step
+                adjusting = True
+                highNibble = -1
+                Return echo & "OK" & vbCrLf
+            Case "82" ' modulation on or off
+                If cmd.Length < 6 Then Return Nothing
                 Return echo & vbCrLf
             Case "91" ' transmitter on or off
                 If cmd.Length < 3 Then Return Nothing
