@@ -48,8 +48,26 @@ Public Class TuneTests
         Assert.Equal(factory, TuneFrequency(140, Function() main.Form.cmdCancel_1))
     End Sub
 
-    Private Sub Main_Plug(model As String)
-        Radio.Start(model)
+    <Fact>
+    Public Sub TuneRefusesAWrongPasswordAndAMissingRadio()
+        LastPW = ""
+        Main_Plug("RQX-411", "--password 4711")
+        Dim messages = main.Run(Sub() main.Form.mTuneRadio.PerformClick(),
+                                Sub(f)
+                                    Dim dialog = DirectCast(f, diaPassword)
+                                    dialog.PasswordTextBox.Text = "0000"
+                                    dialog.OK.PerformClick()
+                                End Sub)
+        Assert.Contains("Bad Password!: The Password is incorrect for this radio!", messages)
+        Assert.False(main.Form.pnlTune.Visible)
+        Radio.Stop()
+        messages = main.Run(Sub() main.Form.mTuneRadio.PerformClick())
+        Assert.Contains("No Radio!: Radio is not detected or is busy! Please wait" & vbCrLf & "before trying again.", messages)
+        Assert.False(main.Form.pnlTune.Visible)
+    End Sub
+
+    Private Sub Main_Plug(model As String, Optional options As String = "")
+        Radio.Start(model, options)
         For i = 1 To 100
             If main.Form.lblComStatus.Text = "Connected" Then Exit For
             Threading.Thread.Sleep(100)
