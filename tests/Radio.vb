@@ -17,6 +17,16 @@ Public Class Radio
         standIn.StandardOutput.ReadLine() ' "radio <model> on COM7" once it listens
     End Sub
 
+    ' Starts the radio and waits for the program to find its cable (DetectUSB).
+    Public Shared Sub Plug(main As MainForm, model As String, Optional options As String = "")
+        Start(model, options)
+        For i = 1 To 100
+            If main.Form.lblComStatus.Text = "Connected" AndAlso main.Form.mradioRead.Enabled Then Return
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal("Connected", main.Form.lblComStatus.Text)
+    End Sub
+
     ' The radio stops answering (its cable stays).
     Public Shared Sub [Stop]()
         If standIn Is Nothing Then Return

@@ -14,19 +14,9 @@ Public Class RadioTests
         Radio.Stop()
     End Sub
 
-    ' Starts the radio and waits for the program to find its cable (DetectUSB).
-    Private Sub Plug(model As String, Optional options As String = "")
-        Radio.Start(model, options)
-        For i = 1 To 100
-            If main.Form.lblComStatus.Text = "Connected" AndAlso main.Form.mradioRead.Enabled Then Return
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.Equal("Connected", main.Form.lblComStatus.Text)
-    End Sub
-
     <Fact>
     Public Sub CableDetectionReadAndProgram()
-        Plug("RQX-417")
+        Radio.Plug(main, "RQX-417")
         Assert.True(main.Form.mradioRead.Enabled)
         Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
         Assert.Equal("RQX-417", ModelName)
@@ -42,7 +32,7 @@ Public Class RadioTests
 
     <Fact>
     Public Sub ProgrammingDataOfAnotherModelIsRefused()
-        Plug("RQX-417")
+        Radio.Plug(main, "RQX-417")
         Dim settings = Path.Combine(Application.StartupPath, "RQX-411_default.rdf")
         Assert.Empty(main.Run(Sub() main.Form.mfileOpen.PerformClick(), MainForm.FileChoice(settings)))
         Assert.Equal({"Radio Programming Error!: Warning! RQX-411 cannot be programmed into RQX-417"}, main.Run(Sub() main.Form.mradioProgram.PerformClick()))
@@ -50,7 +40,7 @@ Public Class RadioTests
 
     <Fact>
     Public Sub ARadioThatDoesNotAnswerIsNotCommunicating()
-        Plug("RQX-411")
+        Radio.Plug(main, "RQX-411")
         Radio.Stop()
         Dim messages = main.Run(Sub() main.Form.mradioRead.PerformClick())
         Assert.Single(messages)
@@ -60,7 +50,7 @@ Public Class RadioTests
     <Fact>
     Public Sub ARadioWithAPasswordAsksForItAndRefusesAWrongOne()
         LastPW = ""
-        Plug("RQX-417", "--password 4711")
+        Radio.Plug(main, "RQX-417", "--password 4711")
         main.Run(Sub() main.Form.rtbCustID.Text = "BEFORE")
         Assert.Equal({"Bad Password!: The Password is incorrect for this radio!"}, main.Run(Sub() main.Form.mradioRead.PerformClick(), Ask("0000")))
         Assert.Equal("BEFORE", main.Form.rtbCustID.Text)

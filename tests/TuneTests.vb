@@ -33,7 +33,7 @@ Public Class TuneTests
     <Fact>
     Public Sub TuneSaveCancelResetAndExit()
         LastPW = ""
-        Main_Plug("RQX-411")
+        Radio.Plug(main, "RQX-411")
         Dim factory = TuneFrequency(140, Function() main.Form._cmdSave_1)
         Assert.True(main.Form.pnlMain.Visible)
         Assert.False(main.Form.mTuneRadio.Checked)
@@ -51,7 +51,7 @@ Public Class TuneTests
     <Fact>
     Public Sub TuneRefusesAWrongPasswordAndAMissingRadio()
         LastPW = ""
-        Main_Plug("RQX-411", "--password 4711")
+        Radio.Plug(main, "RQX-411", "--password 4711")
         Dim messages = main.Run(Sub() main.Form.mTuneRadio.PerformClick(),
                                 Sub(f)
                                     Dim dialog = DirectCast(f, diaPassword)
@@ -66,11 +66,4 @@ Public Class TuneTests
         Assert.False(main.Form.pnlTune.Visible)
     End Sub
 
-    Private Sub Main_Plug(model As String, Optional options As String = "")
-        Radio.Start(model, options)
-        For i = 1 To 100
-            If main.Form.lblComStatus.Text = "Connected" Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-    End Sub
 End Class
