@@ -8,12 +8,14 @@ Public Class MainForm
     Implements IDisposable
 
     Public Form As frmMain
+    Public StatusAtStart As String
 
     Public Sub New()
         Dim ready As New ManualResetEvent(False)
         Dim ui As New Thread(Sub()
                                  Form = Global.RQX_PCPS.My.MyProject.Forms.frmMain
                                  Form.Show()
+                                 StatusAtStart = Form.lblComStatus.Text
                                  ready.Set()
                                  Application.Run()
                              End Sub)
@@ -32,6 +34,7 @@ Public Class MainForm
                         Dim handled As New HashSet(Of Form)
                         Dim poll As New Windows.Forms.Timer With {.Interval = 100}
                         AddHandler poll.Tick, Sub()
+                                                  handled.RemoveWhere(Function(shown) Not shown.Visible)
                                                   For Each f In Application.OpenForms.Cast(Of Form)().ToList()
                                                       If Not f.Modal OrElse Not f.Visible OrElse Not handled.Add(f) Then Continue For
                                                       Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -39,14 +42,18 @@ Public Class MainForm
                                                           seen.Add(f.Text & ": " & CStr(text.GetValue(f)))
                                                           f.DialogResult = answer
                                                       ElseIf onForm IsNot Nothing Then
-                                                          f.BeginInvoke(Sub()
-                                                                            Try
-                                                                                onForm(f)
-                                                                            Catch ex As Exception
-                                                                                seen.Add("test error: " & f.GetType().Name & " " & f.Text & " [" & String.Join(",", AllControls(f).Select(Function(c) c.GetType().Name & ":" & c.Text)) & "] " & ex.Message)
-                                                                                f.DialogResult = DialogResult.Cancel
-                                                                            End Try
-                                                                        End Sub)
+                                                          ' From a timer of its own, so that windows this one opens are handled too.
+                                                          Dim once As New Windows.Forms.Timer With {.Interval = 1}
+                                                          AddHandler once.Tick, Sub()
+                                                                                    once.Dispose()
+                                                                                    Try
+                                                                                        onForm(f)
+                                                                                    Catch ex As Exception
+                                                                                        seen.Add("test error: " & f.GetType().Name & " " & f.Text & " [" & String.Join(",", AllControls(f).Select(Function(c) c.GetType().Name & ":" & c.Text)) & "] " & ex.Message)
+                                                                                        f.DialogResult = DialogResult.Cancel
+                                                                                    End Try
+                                                                                End Sub
+                                                          once.Start()
                                                       Else
                                                           f.DialogResult = DialogResult.Cancel
                                                       End If
@@ -84,6 +91,7 @@ Public Class MainForm
     ' As frmMain_FormClosing does without a cable: stops the cable search.
     Public Sub Dispose() Implements IDisposable.Dispose
         CurrComPort = -1
+        Radio.Unplug()
         Form.Invoke(Sub() Application.ExitThread())
     End Sub
 End Class

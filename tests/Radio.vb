@@ -27,6 +27,12 @@ Public Class Radio
         Assert.Equal("Connected", main.Form.lblComStatus.Text)
     End Sub
 
+    ' Takes the radio and its cable away, at the end of the tests.
+    Public Shared Sub Unplug()
+        [Stop]()
+        If socat IsNot Nothing Then socat.Kill()
+    End Sub
+
     ' The radio stops answering (its cable stays).
     Public Shared Sub [Stop]()
         If standIn Is Nothing Then Return

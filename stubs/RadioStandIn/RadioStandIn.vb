@@ -19,6 +19,14 @@ Module RadioStandIn
     Private writeAt As Integer = -1      ' the next address written in write mode ("*02aaaa")
     Private highNibble As Integer = -1
     Private adjusting As Boolean         ' taking live alignment values ("*13", "*16", ...)
+    ' The voice message flash: messages 1 to 6 one after another; message 0 is all of them.
+    Private ReadOnly flash(524287) As Byte
+    Private ReadOnly slotAt As Integer() = {0, 0, 65536, 262144, 327680, 393216, 458752}
+    Private ReadOnly slotLength As Integer() = {524288, 65536, 196608, 65536, 65536, 65536, 65536}
+    Private audioAt As Integer = -1, audioEnd As Integer, audioSlot As Integer
+    Private recording As Integer = -1    ' the message being recorded (from the microphone or a .wav)
+    Private recordStart As Date
+    Private fromMicrophone As Boolean
 
     Sub Main(ByVal args() As String)
         Dim password = If(Array.IndexOf(args, "--password") > 0, args(Array.IndexOf(args, "--password") + 1), "")
@@ -40,7 +48,7 @@ Module RadioStandIn
         Do
             Dim b = port.ReadByte()
             If b < 0 Then Exit Do
-            Answer(ChrW(b))
+            If audioAt >= 0 Then TakeAudio(CByte(b)) Else Answer(ChrW(b))
         Loop
         Unplug()
     End Sub
@@ -94,8 +102,38 @@ Module RadioStandIn
 
     Private Sub Send(ByVal reply As String)
         Dim bytes = reply.Select(Function(c) CByte(AscW(c))).ToArray()
-        port.Write(bytes, 0, bytes.Length)
-        port.Flush()
+        SyncLock port
+            port.Write(bytes, 0, bytes.Length)
+            port.Flush()
+        End SyncLock
+    End Sub
+
+    ' Audio of a .snd file ("*96n"): stored as it comes, a "K" for every 16 bytes.
+    Private Sub TakeAudio(ByVal b As Byte)
+        flash(audioAt) = b
+        audioAt += 1
+        If (audioAt - slotAt(audioSlot)) Mod 16 = 0 Then Send("K")
+        If audioAt = audioEnd Then
+            audioAt = -1
+            Recorded(audioSlot)
+        End If
+    End Sub
+
+    ' Marks a message recorded (message 0: all six), as the radio's recorded flags show it.
+    Private Sub Recorded(ByVal slot As Integer)
+        image(208) = image(208) Or If(slot = 0, &H3F, 1 << (slot - 1))
+    End Sub
+
+    ' Ends a recording: the message holds what was recorded while it ran.
+    Private Sub StopRecording(ByVal keep As Boolean)
+        Dim slot = recording
+        recording = -1
+        If slot < 0 OrElse Not keep Then Return
+        Dim length = Math.Min(slotLength(slot), CInt((Date.Now - recordStart).TotalSeconds * 16384))
+        For i = 0 To slotLength(slot) - 1
+            flash(slotAt(slot) + i) = If(i < length, 128, 255)
+        Next
+        Recorded(slot)
     End Sub
 
     ' Every character is echoed twice, as the program's SendChar and SendCmd expect, but for the
@@ -110,6 +148,12 @@ Module RadioStandIn
                 command = Nothing
                 Send(reply)
             End If
+            Return
+        End If
+        If c = "0"c AndAlso recording >= 0 Then
+            ' The program ends a .wav recording, or cancels one from the microphone, with "0".
+            StopRecording(Not fromMicrophone)
+            Send("00")
             Return
         End If
         Select Case c
@@ -175,6 +219,39 @@ Module RadioStandIn
             Case "77" ' tune a channel
                 If cmd.Length < 4 Then Return Nothing
                 Return echo & vbCrLf
+            Case "60" ' record a message: "*601n" from the microphone, "*600n" from a .wav
+                If cmd.Length < 4 Then Return Nothing
+                recording = Val(cmd(3))
+                recordStart = Date.Now
+                fromMicrophone = cmd(2) = "1"c
+                Dim slot = recording
+                Threading.Tasks.Task.Run(Sub()
+                                             If fromMicrophone Then
+                                                 ' The message's whole length, then the Program button on the board ends it.
+                                                 Threading.Thread.Sleep((slotLength(slot) \ 16384) * 1000)
+                                                 If recording <> slot Then Return
+                                                 StopRecording(True)
+                                                 Send("0")
+                                             Else
+                                                 Threading.Thread.Sleep(100)
+                                                 Send("R") ' ready: the .wav may play
+                                             End If
+                                         End Sub)
+                Return echo
+            Case "61" ' play a message
+                If cmd.Length < 3 Then Return Nothing
+                Return echo
+            Case "96" ' program a message from a .snd file: its audio follows
+                If cmd.Length < 3 Then Return Nothing
+                audioSlot = Val(cmd(2))
+                audioAt = slotAt(audioSlot)
+                audioEnd = audioAt + slotLength(audioSlot)
+                Return echo
+            Case "97" ' read a message out, for a .snd file
+                If cmd.Length < 3 Then Return Nothing
+                Dim slot = CInt(Val(cmd(2)))
+                Dim audio = New ArraySegment(Of Byte)(flash, slotAt(slot), slotLength(slot))
+                Return echo & New String(audio.Select(Function(b) ChrW(b)).ToArray()) & ChrW(audio.Sum(Function(b) CInt(b)) Mod 256) & vbCrLf
             Case "13", "14", "16", "17", "53", "66", "68" ' transmit for an alignment step
                 adjusting = True
                 highNibble = -1

@@ -1,0 +1,62 @@
+Imports System.IO
+
+' Edit > Voice Messages against the radio stand-in: a message recorded from the radio's
+' microphone and played, saved as a .snd file, that file programmed into another message and
+' saved again.
+<Collection("main form")>
+Public Class VoiceTests
+    Implements IDisposable
+    Private ReadOnly main As MainForm
+
+    Public Sub New(fixture As MainForm)
+        main = fixture
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Radio.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub MicrophoneRecordPlaySndSaveAndSndProgram()
+        Dim folder = Path.Combine(Path.GetTempPath(), "rqx-voice")
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Directory.CreateDirectory(folder)
+        Dim alert = Path.Combine(folder, "alert.snd"), sensor = Path.Combine(folder, "sensor.snd")
+        LastPW = ""
+        Radio.Plug(main, "RQX-117M")
+        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
+        ' What opens after the messages dialog, in order.
+        Dim next_ As New Queue(Of Action(Of Form))({
+            Sub(f) SaveMessage(f, "cmdVoiceAlrt"), MainForm.FileChoice(alert),
+            MainForm.FileChoice(alert),
+            Sub(f) SaveMessage(f, "cmdSenDetOn"), MainForm.FileChoice(sensor)})
+        Dim recorded As Boolean
+        Dim messages = main.Run(Sub() main.Form.mEditMessages.PerformClick(),
+                                Sub(f)
+                                    If TypeOf f Is diaRecMsg Then Return ' records until the radio ends it
+                                    If Not TypeOf f Is frmMessages Then next_.Dequeue()(f) : Return
+                                    Dim msgs = DirectCast(f, frmMessages)
+                                    msgs.cmdVoiceAlrtRec.PerformClick()
+                                    recorded = msgs.chkVoiceAlrtRec.Checked
+                                    msgs.cmdVoiceAlrtPlay.PerformClick()
+                                    msgs.cmdSndSave.PerformClick()
+                                    msgs.rbSnd.PerformClick()
+                                    msgs.cmdSenDetOnRec.PerformClick()
+                                    msgs.cmdSndSave.PerformClick()
+                                    msgs.cmdDone.PerformClick()
+                                End Sub)
+        Assert.Empty(messages)
+        Assert.True(recorded)
+        Assert.True(RadioData.MessageData.SensorOnMessageRecorded)
+        Dim saved = File.ReadAllBytes(alert)
+        Assert.True(saved.Length > 65536)
+        Assert.Equal(saved.Skip(20), File.ReadAllBytes(sensor).Skip(20))
+    End Sub
+
+    ' In the .snd save dialog: reads the message of that button out of the radio, then OK.
+    Private Shared Sub SaveMessage(f As Form, button As String)
+        Dim dialog = DirectCast(f, diaDotSndSave)
+        DirectCast(MainForm.AllControls(dialog).First(Function(c) c.Name = button), Button).PerformClick()
+        dialog.OK_Button.PerformClick()
+    End Sub
+End Class
