@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# ./run.sh test            builds the program and its tests and runs the tests
+# ./run.sh test [-class T] builds the program and its tests and runs the tests (or those of T)
 # ./run.sh start           builds and starts the program with its hosts
 # ./run.sh start --radio RQX-411 [--password P]
 #                          the same with a radio stand-in on the cable (COM7)
@@ -39,6 +39,7 @@ setup() {
 
 case "${1:-start}" in
   test)
+    shift
     setup
     dotnet build "$here/tests/RQXPCPS.Tests.vbproj" -c Release -v q -nologo
     dotnet build "$here/stubs/RadioStandIn/RadioStandIn.vbproj" -c Release -v q -nologo
@@ -46,7 +47,7 @@ case "${1:-start}" in
     # The runner sits beside the tests, so Application.StartupPath is the program's folder.
     cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out"
     # Into a file, not a pipe: a viewer the tests open keeps the output open.
-    (cd "$out" && mono xunit.console.exe RQXPCPS.Tests.dll -noappdomain -parallel none > "$work/test.log" 2>&1) || true
+    (cd "$out" && mono xunit.console.exe RQXPCPS.Tests.dll -noappdomain -parallel none "$@" > "$work/test.log" 2>&1) || true
     cat "$work/test.log"
     total=$(grep -o 'Total: [0-9]*' "$work/test.log" | tail -1 | grep -o '[0-9]*')
     bad=$(grep -o 'Errors: [0-9]*, Failed: [0-9]*' "$work/test.log" | tail -1 | awk '{print $2 + $4}')
