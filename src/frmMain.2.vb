@@ -305,12 +305,12 @@ Partial Public Class frmMain
         Dim detect As New DetectUSB
 
         AddHandler detect.FoundUSB, AddressOf FoundUSBEventHandler
-        ' FindPorts runs off the UI thread, and FoundUSBEventHandler runs on that thread.
+        ' FindPorts runs off the UI thread; FoundUSBEventHandler hands the menus to the UI thread.
         Thread = New System.Threading.Thread(AddressOf detect.FindPorts)
         Thread.Start()
     End Sub
     Public Sub FoundUSBEventHandler()
-        EnableMenus_wComm()
+        BeginInvoke(New MethodInvoker(AddressOf EnableMenus_wComm))
     End Sub
     Public Sub menuHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tsmQ_Series.Click, tsmNXDN_Series.Click, tsmDMR_Series.Click
         Dim sMsg As String

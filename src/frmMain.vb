@@ -112,9 +112,8 @@ Partial Public Class frmMain
     ''' </summary>
     Dim Thread As System.Threading.Thread
     ''' <summary>
-    ''' This is a field rather than a constant, so it holds 0 until something assigns it.
-    ''' Comparisons against incoming window messages only work after it has been set.
+    ''' The window message Windows sends when a device comes or goes.
     ''' </summary>
-    Private WM_DEVICECHANGE As Integer
+    Private WM_DEVICECHANGE As Integer = &H219
 
 End Class

@@ -6,10 +6,7 @@ Public Class EditDialogTests
 
     Public Sub New(fixture As MainForm)
         main = fixture
-        main.Run(Sub()
-                     main.Form.cmbType.SelectedIndex = main.Form.cmbType.Items.Count - 1
-                     main.Form.cmbType.SelectedIndex = 6 ' RQX-411, UHF 450 to 470 MHz
-                 End Sub)
+        main.ChooseModel(6) ' RQX-411, UHF 450 to 470 MHz
     End Sub
 
     Private Shared Function Frequency(row As Integer, first As Integer) As String

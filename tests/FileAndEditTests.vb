@@ -1,5 +1,3 @@
-Imports System.IO
-
 <Collection("main form")>
 Public Class FileAndEditTests
     Private ReadOnly main As MainForm
@@ -11,17 +9,9 @@ Public Class FileAndEditTests
         Directory.CreateDirectory(folder)
     End Sub
 
-    ' Chooses the model on that row of the Model list, as a user picks it, from the placeholder.
-    Private Function ChooseModel(row As Integer) As List(Of String)
-        Return main.Run(Sub()
-                            main.Form.cmbType.SelectedIndex = main.Form.cmbType.Items.Count - 1
-                            main.Form.cmbType.SelectedIndex = row
-                        End Sub)
-    End Function
-
     <Fact>
     Public Sub ChoosingAModelFillsItsDefaults()
-        Assert.Empty(ChooseModel(6))
+        Assert.Empty(main.ChooseModel(6))
         Assert.Equal("RQX-411", ModelName)
         Assert.Equal("30", main.Form.rtbResetTime.Text)
         Assert.True(main.Form.mfileSave.Enabled)
@@ -31,7 +21,7 @@ Public Class FileAndEditTests
     <Fact>
     Public Sub SaveThenOpenKeepsTheEditedFields()
         Dim file = Path.Combine(folder, "saved.rdf")
-        ChooseModel(6)
+        main.ChooseModel(6)
         main.Run(Sub()
                      main.Form.rtbCustID.Text = "GATE 7"
                      main.Form.rtbResetTime.Text = "45"
@@ -39,7 +29,7 @@ Public Class FileAndEditTests
                      main.Form.mfileSave.PerformClick()
                  End Sub, MainForm.FileChoice(file))
         Assert.True(IO.File.Exists(file))
-        ChooseModel(0)
+        main.ChooseModel(0)
         Assert.Equal("", main.Form.rtbCustID.Text)
         Dim messages = main.Run(Sub() main.Form.mfileOpen.PerformClick(), MainForm.FileChoice(file))
         Assert.Empty(messages)
@@ -53,7 +43,7 @@ Public Class FileAndEditTests
     Public Sub OpenRefusesAFileThatIsNoSettingsFileAndCancelSaysNothing()
         Dim file = Path.Combine(folder, "notes.rdf")
         IO.File.WriteAllText(file, "shopping list")
-        ChooseModel(6)
+        main.ChooseModel(6)
         Dim messages = main.Run(Sub() main.Form.mfileOpen.PerformClick(), MainForm.FileChoice(file))
         Assert.Equal({"Invalid Data File: This doesn't appear to be a valid Radio data file...Please try again.",
                       "File System Error: Error reading data file..."}, messages)
@@ -74,12 +64,12 @@ Public Class FileAndEditTests
     <Fact>
     Public Sub OpenFileSaveAsConvertsASettingsFile()
         Dim source = Path.Combine(folder, "old.rdf"), target = Path.Combine(folder, "new.rdf")
-        ChooseModel(6)
+        main.ChooseModel(6)
         main.Run(Sub()
                      main.Form.rtbCustID.Text = "OLD FILE"
                      main.Form.mfileSave.PerformClick()
                  End Sub, MainForm.FileChoice(source))
-        ChooseModel(0)
+        main.ChooseModel(0)
         Dim answers As New Queue(Of Action(Of Form))({MainForm.FileChoice(source), MainForm.FileChoice(target)})
         Dim messages = main.Run(Sub() main.Form.GetType().GetMethod("OpenFileSaveAsToolStripMenuItem_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.Form, {main.Form.OpenFileSaveAsToolStripMenuItem, EventArgs.Empty}),
                                 Sub(f) answers.Dequeue()(f))

@@ -12,6 +12,7 @@ Public Class HelpTests
     <Fact>
     Public Sub AManualOpensInTheViewerAndAMissingOneIsNotFound()
         Dim manual = Path.Combine(Application.StartupPath, "RQX-PCPS_Programmer.pdf")
+        main.ChooseModel(6) ' an RQX-411, whose manual this is
         Try
             Assert.Empty(main.Run(Sub() main.Form.tsmQ_Series.PerformClick()))
             Threading.Thread.Sleep(1000)

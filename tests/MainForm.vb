@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports System.Threading
-
 ' The main form, created through My.Application's forms and shown as the program starts it, on
 ' a thread of its own that runs the message loop; the tests of the "main form" collection run
 ' their steps on that thread, as the program's menus and buttons run.
@@ -70,6 +67,17 @@ Public Class MainForm
     End Function
 
     ' An onForm that answers a file dialog with path (or cancels it with Nothing).
+    ' Chooses the model on that row of the Model list, as a user picks it, from the placeholder.
+    ' After a radio read the list stays locked until the program starts again, as it does here
+    ' for each test.
+    Public Function ChooseModel(row As Integer) As List(Of String)
+        Return Run(Sub()
+                       Form.pnlType.Enabled = True
+                       Form.cmbType.SelectedIndex = Form.cmbType.Items.Count - 1
+                       Form.cmbType.SelectedIndex = row
+                   End Sub)
+    End Function
+
     Public Shared Function FileChoice(path As String) As Action(Of Form)
         Return Sub(f)
                    If path Is Nothing Then f.DialogResult = DialogResult.Cancel : Return

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ' File > Page Setup, Print Preview and Print, as frmMain calls NewPrint, for a model chosen
 ' without a radio; the default printer is CUPS's PDF printer, which writes to ~/PDF.
 <Collection("main form")>
@@ -9,11 +7,8 @@ Public Class PrintTests
 
     Public Sub New(fixture As MainForm)
         main = fixture
-        main.Run(Sub()
-                     main.Form.cmbType.SelectedIndex = main.Form.cmbType.Items.Count - 1
-                     main.Form.cmbType.SelectedIndex = 6
-                     main.Form.rtbCustID.Text = "NORTH GATE"
-                 End Sub)
+        main.ChooseModel(6)
+        main.Run(Sub() main.Form.rtbCustID.Text = "NORTH GATE")
     End Sub
 
     ' Prints through File > Print and returns the PDF's text and its pdfinfo.

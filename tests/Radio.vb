@@ -1,5 +1,3 @@
-Imports System.IO
-
 ' The radio stand-in (stubs/RadioStandIn) on the cable: socat joins ./COM7, which the program
 ' opens, to the radio's end; the stand-in is started as the model a test wants.
 Public Class Radio

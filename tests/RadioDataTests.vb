@@ -1,5 +1,3 @@
-Imports System.IO
-
 ' The rules Read Radio and Program Radio rest on: InBuftoRadioData decodes the radio's memory
 ' image, RadioDataToOutbuf encodes it again.
 <Collection("main form")>
@@ -12,10 +10,7 @@ Public Class RadioDataTests
 
     <Fact>
     Public Sub EncodingADecodedImageGivesItBack()
-        main.Run(Sub()
-                     main.Form.cmbType.SelectedIndex = main.Form.cmbType.Items.Count - 1
-                     main.Form.cmbType.SelectedIndex = 6
-                 End Sub)
+        main.ChooseModel(6)
         Dim image = File.ReadAllBytes(Path.Combine(Application.StartupPath, "RQX-411_default.rdf")).Skip(55).Take(1024).ToArray()
         image(0) = &H1A : image(1) = &H45 : image(9) = 77 : image(36) = image(36) Or 32
         Text.Encoding.ASCII.GetBytes("GATE 7").CopyTo(image, 152)

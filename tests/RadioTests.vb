@@ -1,5 +1,3 @@
-Imports System.IO
-
 ' Radio jobs through the program's own Comm code against the radio stand-in.
 <Collection("main form")>
 Public Class RadioTests

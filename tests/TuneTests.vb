@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Edit > Tune Radio against the radio stand-in, through frmMain's tuning handlers and TuningComm.
 <Collection("main form")>
 Public Class TuneTests

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ' Edit > Voice Messages against the radio stand-in: a message recorded from the radio's
 ' microphone and played, saved as a .snd file, that file programmed into another message and
 ' saved again.

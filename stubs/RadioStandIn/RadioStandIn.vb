@@ -5,10 +5,10 @@
 ' answers the commands the program's Comm code sends as that code expects.
 '
 '   mono RadioStandIn.exe <radio end> <n of COM<n>> <model, as in the Model list> [--password P]
-Imports System.IO
-Imports System.Text
-Imports Mono.Unix
-Imports Mono.Unix.Native
+'                         [--corrupt] [--bad-board]
+'
+' --corrupt starts it in its boot loader, as a radio whose firmware is corrupt ("!!" to a ping);
+' --bad-board starts its digital board in the board's boot loader (status 1 at address 31).
 
 Module RadioStandIn
     Private port As UnixStream
@@ -27,15 +27,38 @@ Module RadioStandIn
     Private recording As Integer = -1    ' the message being recorded (from the microphone or a .wav)
     Private recordStart As Date
     Private fromMicrophone As Boolean
+    Private revision As String           ' what "*06" reports
+    ' The radio's boot loader ("*04" resets into it): records "2" (write 1024 bytes), "3" (erase
+    ' 1024 bytes), "4" (check the application), "7" (memory map and model), "9" (run it).
+    Private boot As Boolean
+    Private record As String
+    Private ReadOnly program(262143) As Byte   ' application flash; a CY8C6's lies at &H10000000
+    Private blank As Byte                      ' erased flash: &HFF, or 0 on a CY8C6
+    Private comLink As String
+    ' The digital board's boot loader ("*64"): 4 bytes (3 and an address), then a page of 3-byte
+    ' words; "9" leaves it.
+    Private boardPage As List(Of Byte)
+    Private ReadOnly board As New Dictionary(Of Integer, Byte())
 
     Sub Main(ByVal args() As String)
         Dim password = If(Array.IndexOf(args, "--password") > 0, args(Array.IndexOf(args, "--password") + 1), "")
         LoadRadioList()
         radio = RadioList.Where(Function(r) r.Name IsNot Nothing AndAlso RTrim(r.Name) = args(2)).OrderByDescending(Function(r) r.fwrev).First()
         BuildImage(password)
+        revision = Format(Math.Round((radio.fwrev - Int(radio.fwrev)) * 100), "00")
+        blank = If(radio.ProcType = ProcessorType.CY8C6, 0, &HFF)
+        For i = 0 To program.Length - 1 : program(i) = blank : Next
+        boot = Array.IndexOf(args, "--corrupt") > 0
+        If radio.NXDN OrElse radio.DMR Then image(31) = If(Array.IndexOf(args, "--bad-board") > 0, 1, 2)
+        comLink = Path.Combine(Path.GetDirectoryName(Path.GetFullPath(args(0))), "COM" & args(1))
         ' The radio's end of the line passes bytes as they are, and echoes nothing by itself.
         Process.Start("stty", "-F " & args(0) & " raw -echo").WaitForExit()
-        port = New UnixStream(Syscall.open(args(0), OpenFlags.O_RDWR))
+        Dim fd = Syscall.open(args(0), OpenFlags.O_RDWR)
+        port = New UnixStream(fd)
+        ' What was sent before this radio came is not for it.
+        Do While Syscall.poll({New Pollfd With {.fd = fd, .events = PollEvents.POLLIN}}, 1, 0) > 0
+            port.ReadByte()
+        Loop
         cable = "USB\VID_0425&PID_041C\RQX" & args(1) & " USB Serial Port (COM" & args(1) & ")"
         File.AppendAllText(DeviceList, cable & vbLf)
         Dim stopper As New Threading.Thread(Sub()
@@ -48,7 +71,15 @@ Module RadioStandIn
         Do
             Dim b = port.ReadByte()
             If b < 0 Then Exit Do
-            If audioAt >= 0 Then TakeAudio(CByte(b)) Else Answer(ChrW(b))
+            If audioAt >= 0 Then
+                TakeAudio(CByte(b))
+            ElseIf boardPage IsNot Nothing Then
+                BoardLoader(CByte(b))
+            ElseIf boot Then
+                BootLoader(ChrW(b))
+            Else
+                Answer(ChrW(b))
+            End If
         Loop
         Unplug()
     End Sub
@@ -206,16 +237,22 @@ Module RadioStandIn
                 If cmd.Length < 6 Then Return Nothing
                 Dim at = Convert.ToInt32(cmd.Substring(2, 4), 16) Mod image.Length
                 Return echo & ":" & image(at).ToString("X2") & image((at + 1) Mod image.Length).ToString("X2") & vbCrLf
+            Case "04" ' reset into the boot loader: the USB serial port goes and comes back
+                boot = True
+                Threading.Tasks.Task.Run(AddressOf Reset)
+                Return echo
             Case "06" ' firmware revision
-                Return echo & Format(Math.Round((radio.fwrev - Int(radio.fwrev)) * 100), "00") & vbCrLf
+                Return echo & revision & vbCrLf
             Case "07" ' memory map number and model
-                Dim memMap = If(radio.RadioType = 43, "0B", radio.RadioType.ToString("00"))
-                Return echo & memMap & radio.ModelInfo.ToString("X2") & vbCrLf
+                Return echo & MemoryMap() & vbCrLf
+            Case "64" ' the digital board's boot loader, answered once
+                boardPage = New List(Of Byte)
+                Return last
             Case "08" ' the whole memory image and its checksum
                 Dim sum = image.Sum(Function(b) CInt(b)) Mod 256
                 Return echo & New String(image.Select(Function(b) ChrW(b)).ToArray()) & ChrW(sum) & vbCrLf
             Case "67" ' digital board firmware revision
-                Return echo & "01" & vbCrLf
+                Return echo & If(RevisionIn(board.OrderBy(Function(p) p.Key).SelectMany(Function(p) p.Value).ToArray()), "01") & vbCrLf
             Case "77" ' tune a channel
                 If cmd.Length < 4 Then Return Nothing
                 Return echo & vbCrLf
@@ -266,4 +303,109 @@ Module RadioStandIn
                 Return echo
         End Select
     End Function
+
+    Private Function MemoryMap() As String
+        Return If(radio.RadioType = 43, "0B", radio.RadioType.ToString("00")) & radio.ModelInfo.ToString("X2")
+    End Function
+
+    ' A reset: the radio's USB serial port is gone for a moment (its device and COM port), then
+    ' comes back with the boot loader answering.
+    Private Sub Reset()
+        Threading.Thread.Sleep(300)
+        Dim target = New UnixSymbolicLinkInfo(comLink).ContentsPath
+        File.Delete(comLink)
+        File.WriteAllLines(DeviceList, File.ReadAllLines(DeviceList).Where(Function(l) l <> cable))
+        Threading.Thread.Sleep(1500)
+        Call New UnixSymbolicLinkInfo(comLink).CreateSymbolicLinkTo(target)
+        File.AppendAllText(DeviceList, cable & vbLf)
+    End Sub
+
+    Private Sub BootLoader(ByVal c As Char)
+        Const accepted = "1" & vbCrLf & "OK" & vbCrLf, refused = "0" & vbCrLf & "ER" & vbCrLf
+        If record Is Nothing Then
+            Select Case c
+                Case "2"c, "3"c
+                    record = c
+                Case "4"c
+                    Send(If(ApplicationWhole(), accepted, refused))
+                Case "7"c
+                    Send("7" & MemoryMap() & vbCrLf)
+                Case "9"c
+                    Send("9")
+                    boot = Not ApplicationWhole()
+                    If Not boot Then revision = If(RevisionIn(program), revision)
+                Case Else
+                    Send("!!")
+            End Select
+            Return
+        End If
+        record &= c
+        If record.Length = If(record(0) = "2"c, 1 + 6 + 2048 + 8, 1 + 6 + 8) Then
+            Send(If(TakeRecord(record), accepted, refused))
+            record = Nothing
+        ElseIf record.Length Mod 16 = 0 Then
+            Send("P" & vbCrLf & ">")
+        End If
+    End Sub
+
+    ' A record: its type, the address's upper 24 bits, for "2" 1024 bytes in hex, and the CRC-32
+    ' of all that text.
+    Private Function TakeRecord(ByVal text As String) As Boolean
+        Dim body = Encoding.ASCII.GetBytes(text.Substring(0, text.Length - 8))
+        If Crc32(body, 0, body.Length).ToString("X8") <> text.Substring(text.Length - 8) Then Return False
+        Dim at = (Convert.ToInt32(text.Substring(1, 6), 16) << 8) And &HFFFFFFF
+        If at + 1024 > program.Length Then Return False
+        For i = 0 To 1023
+            program(at + i) = If(text(0) = "2"c, Convert.ToByte(text.Substring(7 + 2 * i, 2), 16), blank)
+        Next
+        Return True
+    End Function
+
+    ' The application is whole when its last 16 bytes hold its start address, a CRC-32 value and
+    ' the bytes that make the CRC-32 from that start to its last byte come out at that value.
+    Private Function ApplicationWhole() As Boolean
+        Dim last = Array.FindLastIndex(program, Function(b) b <> blank)
+        If last < 15 Then Return False
+        Dim word = Function(at As Integer) CUInt(program(at)) << 24 Or CUInt(program(at + 1)) << 16 Or CUInt(program(at + 2)) << 8 Or program(at + 3)
+        Dim start = word(last - 15)
+        Return start <= last AndAlso Crc32(program, start, last - start + 1) = word(last - 11)
+    End Function
+
+    Private Function Crc32(ByVal bytes As Byte(), ByVal start As Integer, ByVal count As Integer) As UInteger
+        Dim crc = &HFFFFFFFFUI
+        For i = start To start + count - 1
+            crc = crc Xor bytes(i)
+            For bit = 1 To 8
+                crc = If((crc And 1) = 1, (crc >> 1) Xor &HEDB88320UI, crc >> 1)
+            Next
+        Next
+        Return Not crc
+    End Function
+
+    ' The revision a firmware image carries: the two digits after "FWREV", if it has them.
+    Private Function RevisionIn(ByVal flash As Byte()) As String
+        Dim text = Encoding.ASCII.GetString(flash)
+        Dim at = text.IndexOf("FWREV")
+        Return If(at < 0 OrElse at + 7 > text.Length, Nothing, text.Substring(at + 5, 2))
+    End Function
+
+    ' The digital board takes a page (an NXDN board 512 words, a DMR board 1024) and answers with
+    ' its address and first words read back, then the 16-bit sum of address and page.
+    Private Sub BoardLoader(ByVal b As Byte)
+        If boardPage.Count = 0 AndAlso b = AscW("9"c) Then
+            Send("9")
+            boardPage = Nothing
+            image(31) = 2
+            Return
+        End If
+        boardPage.Add(b)
+        Dim pageLength = If(radio.NXDN, 1536, 3072)
+        If boardPage.Count < 4 + pageLength Then Return
+        Dim at = CInt(boardPage(1)) << 16 Or CInt(boardPage(2)) << 8 Or boardPage(3)
+        board(at) = boardPage.Skip(4).ToArray()
+        Dim sum = (at + board(at).Sum(Function(x) CInt(x))) And &HFFFF
+        Dim reply = boardPage.Take(4).Concat(board(at).Take(If(radio.NXDN, 93, 189))).Concat({CByte(sum >> 8), CByte(sum And 255)})
+        Send(New String(reply.Select(Function(x) ChrW(x)).ToArray()))
+        boardPage.Clear()
+    End Sub
 End Module

@@ -2,8 +2,6 @@
 ' place for the two queries the program makes to find its USB cable. It answers them from the
 ' USB devices listed, one a line ("<PnP device id> <name>"), in the file named by the
 ' environment variable RQX_USB_DEVICES; with no file or an empty one, no device is attached.
-Imports System.Collections.Generic
-Imports System.IO
 
 Namespace System.Management
 
@@ -12,6 +10,7 @@ Namespace System.Management
 
         Public Sub New(ByVal query As String)
             queryString = query
+            DeviceChange.Start()
         End Sub
 
         Public Function [Get]() As ManagementObjectCollection
