@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # ./run.sh test [-class T] builds the program and its tests and runs the tests (or those of T)
 # ./run.sh start           builds and starts the program with its hosts
-# ./run.sh start --radio RQX-411 [--password P]
+# ./run.sh start --radio RQX-411 [--password P] [--corrupt] [--bad-board]
 #                          the same with a radio stand-in on the cable (COM7)
 set -eu
 here=$(cd "$(dirname "$0")" && pwd)
