@@ -10,7 +10,7 @@ mkdir -p "$work"
 
 setup() {
   local need=""
-  for p in mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils xdg-utils mupdf socat; do
+  for p in mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils xdg-utils mupdf socat pulseaudio libasound2-plugins; do
     dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
   done
   if [ -n "$need" ]; then
@@ -27,6 +27,10 @@ setup() {
     pgrep -f "Xvfb :77" >/dev/null || (Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &)
     sleep 1
   fi
+  # Sound: ALSA plays through PulseAudio into a null sink, at the sound's own pace.
+  pgrep -x pulseaudio >/dev/null || pulseaudio -D --exit-idle-time=-1 -n --load=module-null-sink --load=module-native-protocol-unix 2>/dev/null || true
+  printf 'pcm.!default { type pulse }\nctl.!default { type pulse }\n' > "$work/asound.conf"
+  export ALSA_CONFIG_PATH="/usr/share/alsa/alsa.conf:$work/asound.conf"
   # The WMI stand-in's list of attached USB devices (stubs/System.Management).
   export RQX_USB_DEVICES="$work/usb-devices.txt"
   touch "$RQX_USB_DEVICES"

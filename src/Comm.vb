@@ -344,12 +344,15 @@ Module Comm
         Dim AudioMessageType As Object
 
         If Not AudioFilename = "" Then
+            AudioBuffer = Nothing
             GetAudioFile(AudioFilename)
         Else
             ProgramAudio = False
             FileClose(1)
             Exit Function
         End If
+        ' GetAudioFile leaves no audio when the file is not a sound file.
+        If AudioBuffer Is Nothing Then ProgramAudio = False : Exit Function
 
         'Let's check and make sure audio filne is the correct length
         AudioMessageType = sender.AccessibleName

@@ -51,6 +51,75 @@ Public Class VoiceTests
         Assert.Equal(saved.Skip(20), File.ReadAllBytes(sensor).Skip(20))
     End Sub
 
+    ' A WAV file of three seconds of silence.
+    Private Shared Function Wav(file As String) As String
+        Using w As New BinaryWriter(IO.File.Create(file))
+            w.Write(Text.Encoding.ASCII.GetBytes("RIFF")) : w.Write(36 + 48000) : w.Write(Text.Encoding.ASCII.GetBytes("WAVEfmt "))
+            w.Write(16) : w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(8000) : w.Write(16000) : w.Write(CShort(2)) : w.Write(CShort(16))
+            w.Write(Text.Encoding.ASCII.GetBytes("data")) : w.Write(48000) : w.Write(New Byte(47999) {})
+        End Using
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub WavRecordRunsForTheFilesLength()
+        Dim sound = Wav(Path.Combine(Path.GetTempPath(), "rqx-greeting.wav"))
+        LastPW = ""
+        Radio.Plug(main, "RQX-117M")
+        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
+        RadioData.MessageData.GreetingMessageRecorded = False
+        Dim took As TimeSpan
+        Dim messages = main.Run(Sub() main.Form.mEditMessages.PerformClick(),
+                                Sub(f)
+                                    If TypeOf f Is diaRecMsg Then
+                                        Dim started = Date.Now
+                                        DirectCast(f, diaRecMsg).cmdRecordWav.PerformClick()
+                                        took = Date.Now - started
+                                        Return
+                                    End If
+                                    If Not TypeOf f Is frmMessages Then MainForm.FileChoice(sound)(f) : Return
+                                    Dim msgs = DirectCast(f, frmMessages)
+                                    msgs.rbWave.PerformClick()
+                                    msgs.cmdGreetingRec.PerformClick()
+                                    msgs.cmdDone.PerformClick()
+                                End Sub)
+        Assert.Empty(messages)
+        Assert.True(RadioData.MessageData.GreetingMessageRecorded)
+        Assert.InRange(took.TotalSeconds, 2, 10) ' the radio records while the PC plays the file
+    End Sub
+
+    <Fact>
+    Public Sub NotASoundFileACancelledChoiceAndARadioNeverReadyRecordNothing()
+        Dim sound = Wav(Path.Combine(Path.GetTempPath(), "rqx-greeting.wav"))
+        LastPW = ""
+        Radio.Plug(main, "RQX-117M")
+        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
+        RadioData.MessageData.GreetingMessageRecorded = False
+        Dim next_ As New Queue(Of Action(Of Form))({
+            MainForm.FileChoice(sound),
+            Sub(f) DirectCast(f, diaRecMsg).cmdRecordWav.PerformClick(), MainForm.FileChoice(Nothing),
+            Sub(f)
+                Radio.Stop()
+                DirectCast(f, diaRecMsg).cmdRecordWav.PerformClick()
+            End Sub, MainForm.FileChoice(sound)})
+        Dim messages = main.Run(Sub() main.Form.mEditMessages.PerformClick(),
+                                Sub(f)
+                                    If Not TypeOf f Is frmMessages Then next_.Dequeue()(f) : Return
+                                    Dim msgs = DirectCast(f, frmMessages)
+                                    msgs.rbSnd.PerformClick()
+                                    msgs.cmdGreetingRec.PerformClick()
+                                    msgs.rbWave.PerformClick()
+                                    msgs.cmdGreetingRec.PerformClick()
+                                    msgs.cmdGreetingRec.PerformClick()
+                                    msgs.cmdDone.PerformClick()
+                                End Sub)
+        Assert.Equal(3, messages.Count)
+        Assert.Equal("Invalid Data File: This doesn't appear to be a valid audio data file...Please try again.", messages(0))
+        Assert.StartsWith("NO MESSAGE PROGRAMMED!: ", messages(1))
+        Assert.StartsWith("Message Record Error!: Message Record Error! No message has been recorded.", messages(2))
+        Assert.False(RadioData.MessageData.GreetingMessageRecorded)
+    End Sub
+
     ' In the .snd save dialog: reads the message of that button out of the radio, then OK.
     Private Shared Sub SaveMessage(f As Form, button As String)
         Dim dialog = DirectCast(f, diaDotSndSave)
