@@ -28,7 +28,7 @@ setup() {
     sleep 1
   fi
   # Sound: ALSA plays through PulseAudio into a null sink, at the sound's own pace.
-  pgrep -x pulseaudio >/dev/null || pulseaudio -D --exit-idle-time=-1 -n --load=module-null-sink --load=module-native-protocol-unix 2>/dev/null || true
+  pulseaudio --check 2>/dev/null || pulseaudio -D --exit-idle-time=-1 -n --load=module-null-sink --load=module-native-protocol-unix 2>/dev/null || true
   printf 'pcm.!default { type pulse }\nctl.!default { type pulse }\n' > "$work/asound.conf"
   export ALSA_CONFIG_PATH="/usr/share/alsa/alsa.conf:$work/asound.conf"
   # The WMI stand-in's list of attached USB devices (stubs/System.Management).
