@@ -2,18 +2,13 @@
 ' loaders, with small firmware files made here.
 <Collection("main form")>
 Public Class FirmwareTests
-    Implements IDisposable
-    Private ReadOnly main As MainForm
+    Inherits RadioTestCase
     Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "rqx-firmware")
     Private Const Complete As String = "Firmware Update: Radio Firmware Update Complete. Radio has been turned off."
 
     Public Sub New(fixture As MainForm)
-        main = fixture
+        MyBase.New(fixture)
         Directory.CreateDirectory(folder)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Radio.Stop()
     End Sub
 
     ' Some made program bytes, carrying the revision the stand-in reports ("FWREV" and two

@@ -39,3 +39,17 @@ Public Class Radio
         standIn = Nothing
     End Sub
 End Class
+
+' A test class whose tests plug in the radio stand-in; the radio stops after each test.
+Public MustInherit Class RadioTestCase
+    Implements IDisposable
+    Protected ReadOnly main As MainForm
+
+    Protected Sub New(fixture As MainForm)
+        main = fixture
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Radio.Stop()
+    End Sub
+End Class

@@ -1,15 +1,10 @@
 ' Radio jobs through the program's own Comm code against the radio stand-in.
 <Collection("main form")>
 Public Class RadioTests
-    Implements IDisposable
-    Private ReadOnly main As MainForm
+    Inherits RadioTestCase
 
     Public Sub New(fixture As MainForm)
-        main = fixture
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Radio.Stop()
+        MyBase.New(fixture)
     End Sub
 
     <Fact>

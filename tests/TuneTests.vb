@@ -1,15 +1,10 @@
 ' Edit > Tune Radio against the radio stand-in, through frmMain's tuning handlers and TuningComm.
 <Collection("main form")>
 Public Class TuneTests
-    Implements IDisposable
-    Private ReadOnly main As MainForm
+    Inherits RadioTestCase
 
     Public Sub New(fixture As MainForm)
-        main = fixture
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Radio.Stop()
+        MyBase.New(fixture)
     End Sub
 
     ' Opens the tuning panel, selects step and option, moves the step's slider to value after Tune,

@@ -1,17 +1,12 @@
 ' Edit > Voice Messages against the radio stand-in: a message recorded from the radio's
 ' microphone and played, saved as a .snd file, that file programmed into another message and
-' saved again.
+' saved again; a message recorded while the PC plays a .wav; and what records nothing.
 <Collection("main form")>
 Public Class VoiceTests
-    Implements IDisposable
-    Private ReadOnly main As MainForm
+    Inherits RadioTestCase
 
     Public Sub New(fixture As MainForm)
-        main = fixture
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Radio.Stop()
+        MyBase.New(fixture)
     End Sub
 
     <Fact>

@@ -60,7 +60,7 @@ Module RadioStandIn
             port.ReadByte()
         Loop
         cable = "USB\VID_0425&PID_041C\RQX" & args(1) & " USB Serial Port (COM" & args(1) & ")"
-        File.AppendAllText(DeviceList, cable & vbLf)
+        ListCable(True)
         Dim stopper As New Threading.Thread(Sub()
                                                 UnixSignal.WaitAny({New UnixSignal(Signum.SIGTERM), New UnixSignal(Signum.SIGINT)})
                                                 Unplug()
@@ -84,15 +84,19 @@ Module RadioStandIn
         Unplug()
     End Sub
 
-    Private ReadOnly Property DeviceList As String
-        Get
-            Return Environment.GetEnvironmentVariable("RQX_USB_DEVICES")
-        End Get
-    End Property
+    ' Lists the cable in the WMI stand-in's device list, or takes it out.
+    Private Sub ListCable(ByVal listed As Boolean)
+        Dim devices = Environment.GetEnvironmentVariable("RQX_USB_DEVICES")
+        If listed Then
+            File.AppendAllText(devices, cable & vbLf)
+        Else
+            File.WriteAllLines(devices, File.ReadAllLines(devices).Where(Function(l) l <> cable))
+        End If
+    End Sub
 
     ' Takes the cable out of the device list and stops.
     Private Sub Unplug()
-        File.WriteAllLines(DeviceList, File.ReadAllLines(DeviceList).Where(Function(l) l <> cable))
+        ListCable(False)
         Environment.Exit(0)
     End Sub
 
@@ -314,10 +318,10 @@ Module RadioStandIn
         Threading.Thread.Sleep(300)
         Dim target = New UnixSymbolicLinkInfo(comLink).ContentsPath
         File.Delete(comLink)
-        File.WriteAllLines(DeviceList, File.ReadAllLines(DeviceList).Where(Function(l) l <> cable))
+        ListCable(False)
         Threading.Thread.Sleep(1500)
         Call New UnixSymbolicLinkInfo(comLink).CreateSymbolicLinkTo(target)
-        File.AppendAllText(DeviceList, cable & vbLf)
+        ListCable(True)
     End Sub
 
     Private Sub BootLoader(ByVal c As Char)
