@@ -10,7 +10,7 @@ mkdir -p "$work"
 
 setup() {
   local need=""
-  for p in mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils xdg-utils mupdf socat pulseaudio libasound2-plugins; do
+  for p in mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils xdg-utils mupdf socat pulseaudio libasound2-plugins xdotool; do
     dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
   done
   if [ -n "$need" ]; then

@@ -32,13 +32,17 @@ Partial Public Class frmMain
             If mradioTerminal.Checked Then
                 mRadio_Click(mradioTerminal, New System.EventArgs)
             End If
-        ElseIf Connected And (e.Control And e.KeyValue = Keys.U) Then
+        ElseIf Connected And (e.Control And e.KeyCode = Keys.U) Then
+            ' Handled, so the key goes no further: under Mono the Model list would hand it here twice.
+            e.Handled = True
             Refresh()
             tsmradioFirmware_Click(sender, New System.EventArgs)
-        ElseIf Connected And (e.Control And e.KeyValue = Keys.N) Then
+        ElseIf Connected And (e.Control And e.KeyCode = Keys.N) Then
+            e.Handled = True
             Refresh()
             tsmSubBoard_Firmware_Click(sender, New System.EventArgs)
-        ElseIf Connected And (e.Control And e.KeyValue = Keys.T) Then
+        ElseIf Connected And (e.Control And e.KeyCode = Keys.T) Then
+            e.Handled = True
             Refresh()
             mEdit_Click(mTuneRadio, New System.EventArgs)
         End If

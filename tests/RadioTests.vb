@@ -60,4 +60,36 @@ Public Class RadioTests
                    dialog.OK.PerformClick()
                End Sub
     End Function
+
+    ' Ctrl+T, Ctrl+U and Ctrl+N typed (X key events) into the Model list, where the program starts.
+    <Fact>
+    Public Sub CtrlTTunesAndCtrlUAndCtrlNAskForFirmware()
+        Radio.Plug(main, "RQX-417NX")
+        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
+        Dim type = Sub(keys As String)
+                       Process.Start("xdotool", keys).WaitForExit()
+                       For i = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+                   End Sub
+        Dim press = Sub(keys As String)
+                        type("windowfocus --sync " & main.Form.Handle.ToString())
+                        main.Form.pnlType.Enabled = True
+                        main.Form.cmbType.Focus()
+                        type("key " & keys)
+                    End Sub
+        Dim tuning As Boolean
+        Assert.Empty(main.Run(Sub()
+                                  press("ctrl+t")
+                                  tuning = main.Form.pnlTune.Visible
+                                  main.Form.cmdExit.PerformClick()
+                              End Sub))
+        Assert.True(tuning)
+        Dim choices As New List(Of String)
+        For Each keys In {"ctrl+u", "ctrl+n"}
+            main.Run(Sub() press(keys), Sub(f)
+                                            choices.AddRange(MainForm.AllControls(f).Select(Function(c) c.Text).Where(Function(t) t.Contains("(*.")))
+                                            f.DialogResult = DialogResult.Cancel
+                                        End Sub)
+        Next
+        Assert.Equal({"Radio Data Files (*.srec)", "Radio Data Files (*.hex)"}, choices)
+    End Sub
 End Class
