@@ -138,6 +138,7 @@ Partial Friend Class frmConvChnl
 				If cmbRxFrqTable.SelectedIndex = 113 Then
 					MsgBox("Selected Table Frequency is not valid.", MsgBoxStyle.OkOnly, "Table Number Error!")
 					cmbRxFrqTable.SelectedIndex = freqset
+					Exit Sub
 				Else
 					rtbRxFreq.Text = FormatFreq(RadioData.FreqTable(cmbRxFrqTable.SelectedIndex - 1))
 				End If

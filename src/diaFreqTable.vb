@@ -35,7 +35,10 @@ Public Class diaFreqTable
             End With
             ' Width is the visible column widths plus the row header plus a margin. For example,
             ' columns 126 and header 41 give 187 + 20 = 207 when there are more than 11 rows.
-            j = dgvFreqTable.Columns.GetColumnsWidth(DataGridViewElementStates.Visible)
+            ' The columns are sized to their cells first, and summed one by one: under Mono they
+            ' are not yet sized at Load, and GetColumnsWidth gives 0.
+            dgvFreqTable.AutoResizeColumns()
+            j = dgvFreqTable.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Sum(Function(c) c.Width)
             If dgvFreqTable.RowCount > 11 Then
                 dgvFreqTable.Width = j + 20 + dgvFreqTable.RowHeadersWidth
             Else

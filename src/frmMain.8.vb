@@ -11,7 +11,7 @@ Partial Public Class frmMain
     ''' example, 151.625 gives "03", two spaces, the formatted frequency and "  Red Dot". A
     ''' frequency with no branch gives "00" and no label.
     ''' </summary>
-    Function dot_star_tag(ByVal frequency As Single, ByVal bw As Byte) As String
+    Function dot_star_tag(ByVal frequency As Double, ByVal bw As Byte) As String
         Dim menu_num As Integer, string_index As String
         menu_num = 0
 

@@ -66,10 +66,13 @@ Public Class EditDialogTests
 
     <Fact>
     Public Sub FrequencyTableAndRadioIDShowRadioData()
-        Dim rows As Integer, model As String = Nothing, range As String = Nothing
+        Dim rows As New List(Of String), model As String = Nothing, range As String = Nothing
         main.Run(Sub() main.Form.mFrequency_Table.PerformClick(),
                  Sub(f)
-                     rows = DirectCast(f, diaFreqTable).dgvFreqTable.RowCount
+                     Dim grid = DirectCast(f, diaFreqTable).dgvFreqTable
+                     ' Every column shows: the grid is as wide as its columns (about 130 and 60 px) and the row header.
+                     Assert.InRange(grid.Width, grid.RowHeadersWidth + 180, 400)
+                     rows = grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) $"{r.HeaderCell.Value} {r.Cells(0).Value} {r.Cells(1).Value}").ToList()
                      f.Close()
                  End Sub)
         main.Run(Sub() main.Form.mRadioID.PerformClick(),
@@ -79,8 +82,29 @@ Public Class EditDialogTests
                      range = id.txtFreqRange.Text
                      id.OK.PerformClick()
                  End Sub)
-        Assert.Equal(N_Table_Freqs, rows)
+        Assert.Equal(N_Table_Freqs, rows.Count)
+        Assert.Contains("10  462.57500  White Dot Narrow", rows)
         Assert.Equal(RadioData.ReadOnlys.EERADMOD.ToString(), model)
         Assert.Equal("450.000000 - 470.000000", range)
+    End Sub
+
+    ' Table entry 113 ("121 Do Not Use") is refused and the channel keeps its frequency.
+    <Fact>
+    Public Sub RadioFrequencyTableListIsLabelledAndRefusesDoNotUse()
+        Dim items As List(Of String) = Nothing, kept As String = Nothing, rx As String = Nothing
+        Dim messages = main.Run(Sub() main.Form.mEdit_Frequency.PerformClick(),
+                                Sub(f)
+                                    Dim chnl = DirectCast(f, frmConvChnl)
+                                    items = chnl.cmbRxFrqTable.Items.Cast(Of String)().ToList()
+                                    chnl.cmbRxFrqTable.SelectedIndex = 0
+                                    rx = chnl.rtbRxFreq.Text
+                                    chnl.cmbRxFrqTable.SelectedIndex = 113
+                                    kept = chnl.cmbRxFrqTable.SelectedIndex & " " & chnl.rtbRxFreq.Text
+                                    chnl.cmdDone.PerformClick()
+                                End Sub)
+        Assert.Contains("10  462.57500  White Dot", items)
+        Assert.StartsWith("121", items(113))
+        Assert.Equal({"Table Number Error!: Selected Table Frequency is not valid."}, messages)
+        Assert.Equal("0 " & rx, kept)
     End Sub
 End Class
