@@ -59,7 +59,7 @@ Public Class FirmwareTests
         Assert.Equal({Complete}, Upgrade(file))
         Dim messages = main.Run(Sub() main.Form.tsmradioFirmware.PerformClick(),
                                 Sub(f)
-                                    Radio.Stop()
+                                    Radio.Hang()
                                     MainForm.FileChoice(file)(f)
                                 End Sub)
         Assert.Equal({"Firmware Update Error: Radio Firmware did not update. Radio did not enter boot mode."}, messages)

@@ -15,8 +15,14 @@ Public Class Radio
         standIn.StandardOutput.ReadLine() ' "radio <model> on COM7" once it listens
     End Sub
 
-    ' Starts the radio and waits for the program to find its cable (DetectUSB).
+    ' Starts the radio and waits for the program to find its cable (DetectUSB), once it has seen
+    ' the cable of a radio stopped before go.
     Public Shared Sub Plug(main As MainForm, model As String, Optional options As String = "")
+        [Stop]()
+        For i = 1 To 100
+            If main.Form.lblComStatus.Text <> "Connected" Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
         Start(model, options)
         For i = 1 To 100
             If main.Form.lblComStatus.Text = "Connected" AndAlso main.Form.mradioRead.Enabled Then Return
@@ -31,9 +37,15 @@ Public Class Radio
         If socat IsNot Nothing Then socat.Kill()
     End Sub
 
-    ' The radio stops answering (its cable stays).
+    ' The radio stops answering; its cable stays.
+    Public Shared Sub Hang()
+        Process.Start("kill", "-STOP " & standIn.Id).WaitForExit()
+    End Sub
+
+    ' The radio stops and its cable goes, as when it is pulled.
     Public Shared Sub [Stop]()
         If standIn Is Nothing Then Return
+        Process.Start("kill", "-CONT " & standIn.Id).WaitForExit()
         Process.Start("kill", standIn.Id.ToString()).WaitForExit()
         standIn.WaitForExit()
         standIn = Nothing

@@ -32,12 +32,22 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub ARadioThatDoesNotAnswerIsNotCommunicating()
+    Public Sub ARadioThatDoesNotAnswerIsNotCommunicatingAndAPulledOneIsDisConnected()
         Radio.Plug(main, "RQX-411")
-        Radio.Stop()
+        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
+        Radio.Hang()
         Dim messages = main.Run(Sub() main.Form.mradioRead.PerformClick())
         Assert.Single(messages)
         Assert.Contains("Radio is not communicating.", messages(0))
+        Radio.Stop()
+        For i = 1 To 50
+            If main.Form.lblComStatus.Text = "Dis-Connected" Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal("Dis-Connected", main.Form.lblComStatus.Text)
+        Assert.False(main.Form._menuRadio_0.Enabled)
+        Radio.Plug(main, "RQX-411")
+        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
     End Sub
 
     <Fact>

@@ -97,7 +97,7 @@ Public Class TuneTests
                                 End Sub)
         Assert.Contains("Bad Password!: The Password is incorrect for this radio!", messages)
         Assert.False(main.Form.pnlTune.Visible)
-        Radio.Stop()
+        Radio.Hang()
         messages = main.Run(Sub() main.Form.mTuneRadio.PerformClick())
         Assert.Contains("No Radio!: Radio is not detected or is busy! Please wait" & vbCrLf & "before trying again.", messages)
         Assert.False(main.Form.pnlTune.Visible)

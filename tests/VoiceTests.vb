@@ -94,7 +94,7 @@ Public Class VoiceTests
             MainForm.FileChoice(sound),
             Sub(f) DirectCast(f, diaRecMsg).cmdRecordWav.PerformClick(), MainForm.FileChoice(Nothing),
             Sub(f)
-                Radio.Stop()
+                Radio.Hang()
                 DirectCast(f, diaRecMsg).cmdRecordWav.PerformClick()
             End Sub, MainForm.FileChoice(sound)})
         Dim messages = main.Run(Sub() main.Form.mEditMessages.PerformClick(),

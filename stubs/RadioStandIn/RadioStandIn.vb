@@ -59,10 +59,14 @@ Module RadioStandIn
         Do While Syscall.poll({New Pollfd With {.fd = fd, .events = PollEvents.POLLIN}}, 1, 0) > 0
             port.ReadByte()
         Loop
+        ' The stop signals are caught before the cable is listed, so a stop always takes it away.
+        Dim stops = {New UnixSignal(Signum.SIGTERM), New UnixSignal(Signum.SIGINT)}
+        ' Its COM port comes back if a stand-in on this end took it away when it stopped.
+        If Not New UnixSymbolicLinkInfo(comLink).Exists Then Syscall.rename(comLink & ".unplugged", comLink)
         cable = "USB\VID_0425&PID_041C\RQX" & args(1) & " USB Serial Port (COM" & args(1) & ")"
         ListCable(True)
         Dim stopper As New Threading.Thread(Sub()
-                                                UnixSignal.WaitAny({New UnixSignal(Signum.SIGTERM), New UnixSignal(Signum.SIGINT)})
+                                                UnixSignal.WaitAny(stops)
                                                 Unplug()
                                             End Sub)
         stopper.IsBackground = True
@@ -94,8 +98,9 @@ Module RadioStandIn
         End If
     End Sub
 
-    ' Takes the cable out of the device list and stops.
+    ' Takes the cable away as a pulled USB cable goes, its COM port with it, and stops.
     Private Sub Unplug()
+        Syscall.rename(comLink, comLink & ".unplugged")
         ListCable(False)
         Environment.Exit(0)
     End Sub
