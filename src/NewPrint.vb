@@ -58,10 +58,10 @@ Module NewPrint
             PrintPreviewDialog1.Width = 1100
             ' A zoom of 1 shows the preview at 100%.
             PrintPreviewDialog1.PrintPreviewControl.Zoom = (1)
+            ' Under Mono the preview renders through a print controller already on the document
+            ' (one that prints), so it is cleared for the preview to put its own.
+            PrintDocument1.PrintController = Nothing
             PrintPreviewDialog1.ShowDialog()
-            ' The preview leaves its own print controller on the document; Print goes to the
-            ' printer again.
-            PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New Printing.StandardPrintController)
         Catch ex As Exception
             MsgBox("An error occurred while trying to load the document for Print Preview. Make sure you currently have access to a printer. A printer must be connected and accessible for Print Preview to work.", , frmMain.Text)
         End Try
@@ -72,8 +72,12 @@ Module NewPrint
         Load_PBox() 'Loads up the RichTextBox with the data to be printed.
         'Load printer stuff
         PrintDialog1.Document = PrintDocument1
-        ' Print raises PrintPage once per page until HasMorePages is False.
-        If PrintDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then PrintDocument1.Print()
+        ' Print raises PrintPage once per page until HasMorePages is False. It goes to the printer
+        ' even when a preview left its own print controller on the document.
+        If PrintDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+            PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New Printing.StandardPrintController)
+            PrintDocument1.Print()
+        End If
     End Sub
 
     Private Sub Load_PBox()
@@ -626,22 +630,19 @@ Module NewPrint
         End If
         ' Calculate the number of lines per page.
         LinesPerPage = PrintHeight / Printfont.Height
-        ' Print data
-        Dim rectPrintingArea As New RectangleF(MarginLeft, MarginTop, PrintWidth, PrintHeight)
+        ' Print data. On the printer it is laid out in points (0.72 of the page settings'
+        ' hundredths of an inch): under Mono the printer places text in points whatever the page
+        ' unit, while the rectangle clips in it. A preview keeps the page unit.
+        Dim toPage As Single = If(PrintDocument1.PrintController.IsPreview, 1, 0.72F)
+        If Not PrintDocument1.PrintController.IsPreview Then e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim rectPrintingArea As New RectangleF(MarginLeft * toPage, MarginTop * toPage, PrintWidth * toPage, PrintHeight * toPage)
         ' LineLimit makes DrawString draw only whole lines. CharFit from MeasureString then counts
         ' only characters on fully fitting lines, so the next page starts at the first line that
         ' did not fit.
         Dim format As New StringFormat(StringFormatFlags.LineLimit)
         ' Mid is 1-based, so j + 1 is the first character not yet printed. MeasureString uses the
         ' same font, size and format as DrawString so that its count matches what is drawn.
-        ' Measured on a page of the printer's resolution (hundredths of an inch): under Mono the
-        ' printer's own Graphics counts every character as fitted.
-        Using page As New Bitmap(1, 1)
-            page.SetResolution(100, 100)
-            Using measure As Graphics = Graphics.FromImage(page)
-                measure.MeasureString(Mid(PBox.Text, j + 1), Printfont, New SizeF(PrintWidth, PrintHeight), format, CharFit, LineFit)
-            End Using
-        End Using
+        e.Graphics.MeasureString(Mid(PBox.Text, j + 1), Printfont, rectPrintingArea.Size, format, CharFit, LineFit)
         e.Graphics.DrawString(Mid(PBox.Text, j + 1), Printfont, Brushes.Black, rectPrintingArea, format)
         ' Collect how many characters have been printed so far.
         j += CharFit

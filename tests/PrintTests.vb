@@ -42,44 +42,78 @@ Public Class PrintTests
         Assert.Contains("RX: 462.150000", pdf(0))
     End Sub
 
-    <Fact>
-    Public Sub PageSetupChoiceHoldsForTheNextPrintAndTheReportRunsOnToMorePages()
+    ' Chooses in File > Page Setup landscape or portrait and, when given, margins; returns the
+    ' margins the dialog showed.
+    Private Function PageSetup(orientation As String, Optional margins As String() = Nothing) As String()
+        Dim shown As String() = Nothing
         Assert.Empty(main.Run(Sub() main.Form.mfilePageSetup.PerformClick(),
                  Sub(f)
                      Dim controls = MainForm.AllControls(f)
-                     controls.OfType(Of RadioButton)().First(Function(r) r.Text.Replace("&", "") = "Landscape").Checked = True
-                     For Each margin In controls.OfType(Of TextBox)()
-                         margin.Text = "60"
+                     controls.OfType(Of RadioButton)().First(Function(r) r.Text.Replace("&", "") = orientation).Checked = True
+                     Dim boxes = controls.OfType(Of TextBox)().ToList()
+                     shown = boxes.Select(Function(b) b.Text).ToArray()
+                     For m = 0 To If(margins Is Nothing, -1, boxes.Count - 1)
+                         boxes(m).Text = margins(m)
                      Next
                      controls.OfType(Of Button)().First(Function(b) b.Text.Contains("OK")).PerformClick()
                  End Sub))
-        Dim pdf = PrintToPdf()
-        Dim size = pdf(1).Split({vbLf}, StringSplitOptions.None).First(Function(l) l.StartsWith("Page size:")).Split(" "c).Where(Function(w) IsNumeric(w)).Select(Function(w) Val(w)).ToArray()
-        Assert.True(size(0) > size(1), pdf(1))
-        Assert.Matches("Pages: +[2-9]", pdf(1))
-        Assert.Contains("NORTH GATE", pdf(0))
-        main.Run(Sub() main.Form.mfilePageSetup.PerformClick(),
-                 Sub(f)
-                     Dim controls = MainForm.AllControls(f)
-                     controls.OfType(Of RadioButton)().First(Function(r) r.Text.Replace("&", "") = "Portrait").Checked = True
-                     For Each margin In controls.OfType(Of TextBox)()
-                         margin.Text = "25"
-                     Next
-                     controls.OfType(Of Button)().First(Function(b) b.Text.Contains("OK")).PerformClick()
-                 End Sub)
+        Return shown
+    End Function
+
+    ' Every line of the report (PBox) is in the printed text (where Mono's larger print font
+    ' wraps a line, its parts follow one another).
+    Private Shared Sub AssertEveryLinePrinted(pdfText As String)
+        Dim words = Function(line As String) String.Concat(line.Split({" "c, vbTab, vbCr, vbLf, ChrW(12)}, StringSplitOptions.RemoveEmptyEntries))
+        Dim printed = words(pdfText)
+        Dim missing = PBox.Text.Split({vbLf}, StringSplitOptions.None).Select(words).Where(Function(l) l <> "" AndAlso Not printed.Contains(l)).ToList()
+        Assert.Empty(missing)
     End Sub
 
     <Fact>
-    Public Sub PrintPreviewShowsTheReport()
-        Dim shown As Boolean
-        Dim messages = main.Run(Sub() main.Form.mfilePrintPreview.PerformClick(),
-                                Sub(f)
-                                    shown = TypeOf f Is PrintPreviewDialog
-                                    f.Close()
-                                End Sub)
-        Assert.Empty(messages)
-        Assert.True(shown)
-        Assert.Contains("CUSTOMER ID:                  NORTH GATE", PBox.Text)
-        Assert.Contains("RX: 462.150000", PBox.Text)
+    Public Sub PageSetupChoiceHoldsForTheNextPrintAndEveryLineLandsOnAPage()
+        main.ChooseModel(main.Form.cmbType.Items.Cast(Of String)().ToList().FindIndex(Function(m) m.StartsWith("RQX-117M ")))
+        Dim defaults = PageSetup("Landscape")
+        Dim pdf = PrintToPdf()
+        Dim size = pdf(1).Split({vbLf}, StringSplitOptions.None).First(Function(l) l.StartsWith("Page size:")).Split(" "c).Where(Function(w) IsNumeric(w)).Select(Function(w) Val(w)).ToArray()
+        Assert.True(size(0) > size(1), pdf(1))
+        AssertEveryLinePrinted(pdf(0))
+        PageSetup("Landscape", defaults.Select(Function(m) "60").ToArray())
+        pdf = PrintToPdf()
+        Assert.Matches("Pages: +[2-9]", pdf(1))
+        AssertEveryLinePrinted(pdf(0))
+        PageSetup("Portrait", defaults)
+        AssertEveryLinePrinted(PrintToPdf()(0))
     End Sub
+
+    ' The preview renders the report each time, also after a print; only Print prints.
+    <Fact>
+    Public Sub PrintPreviewShowsTheReportEachTimeAndOnlyPrintPrints()
+        Directory.CreateDirectory(pdfFolder)
+        Dim before = Directory.GetFiles(pdfFolder).Length
+        Dim pages As New List(Of Integer)
+        Dim preview = Sub() Assert.Empty(main.Run(Sub() main.Form.mfilePrintPreview.PerformClick(),
+                                                  Sub(f)
+                                                      pages.Add(PreviewPages(f))
+                                                      f.Close()
+                                                  End Sub))
+        preview() : preview() : preview()
+        PrintToPdf()
+        preview()
+        Threading.Thread.Sleep(5000)
+        Assert.Equal({1, 1, 1, 1}, pages)
+        Assert.Equal(before + 1, Directory.GetFiles(pdfFolder).Length)
+        Assert.Contains("CUSTOMER ID:                  NORTH GATE", PBox.Text)
+    End Sub
+
+    ' The pages the preview's control holds once it has rendered (none when it failed).
+    Private Shared Function PreviewPages(f As Form) As Integer
+        Dim control = MainForm.AllControls(f).OfType(Of PrintPreviewControl)().First()
+        For i = 1 To 50
+            Application.DoEvents()
+            Dim infos = CType(GetType(PrintPreviewControl).GetField("page_infos", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(control), Array)
+            If infos IsNot Nothing AndAlso infos.Length > 0 Then Return infos.Length
+            Threading.Thread.Sleep(100)
+        Next
+        Return 0
+    End Function
 End Class
