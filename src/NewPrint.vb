@@ -633,8 +633,8 @@ Module NewPrint
         ' Print data. On the printer it is laid out in points (0.72 of the page settings'
         ' hundredths of an inch): under Mono the printer places text in points whatever the page
         ' unit, while the rectangle clips in it. A preview keeps the page unit.
-        Dim toPage As Single = If(PrintDocument1.PrintController.IsPreview, 1, 0.72F)
-        If Not PrintDocument1.PrintController.IsPreview Then e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim toPage As Single = 1
+        If Not PrintDocument1.PrintController.IsPreview Then e.Graphics.PageUnit = GraphicsUnit.Point : toPage = 0.72F
         Dim rectPrintingArea As New RectangleF(MarginLeft * toPage, MarginTop * toPage, PrintWidth * toPage, PrintHeight * toPage)
         ' LineLimit makes DrawString draw only whole lines. CharFit from MeasureString then counts
         ' only characters on fully fitting lines, so the next page starts at the first line that

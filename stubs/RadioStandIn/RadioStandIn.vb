@@ -61,10 +61,8 @@ Module RadioStandIn
         Loop
         ' The stop signals are caught before the cable is listed, so a stop always takes it away.
         Dim stops = {New UnixSignal(Signum.SIGTERM), New UnixSignal(Signum.SIGINT)}
-        ' Its COM port comes back if a stand-in on this end took it away when it stopped.
-        If Not New UnixSymbolicLinkInfo(comLink).Exists Then Syscall.rename(comLink & ".unplugged", comLink)
         cable = "USB\VID_0425&PID_041C\RQX" & args(1) & " USB Serial Port (COM" & args(1) & ")"
-        ListCable(True)
+        PlugCable(True)
         Dim stopper As New Threading.Thread(Sub()
                                                 UnixSignal.WaitAny(stops)
                                                 Unplug()
@@ -88,20 +86,23 @@ Module RadioStandIn
         Unplug()
     End Sub
 
-    ' Lists the cable in the WMI stand-in's device list, or takes it out.
-    Private Sub ListCable(ByVal listed As Boolean)
+    ' Plugs the cable in: its COM port comes (back from COM<n>.unplugged, where a stand-in on
+    ' this end set it aside), then its line in the WMI stand-in's device list. Or pulls it: the
+    ' COM port is set aside, then the line goes.
+    Private Sub PlugCable(ByVal plugged As Boolean)
         Dim devices = Environment.GetEnvironmentVariable("RQX_USB_DEVICES")
-        If listed Then
+        If plugged Then
+            If Not New UnixSymbolicLinkInfo(comLink).Exists Then Syscall.rename(comLink & ".unplugged", comLink)
             File.AppendAllText(devices, cable & vbLf)
         Else
+            Syscall.rename(comLink, comLink & ".unplugged")
             File.WriteAllLines(devices, File.ReadAllLines(devices).Where(Function(l) l <> cable))
         End If
     End Sub
 
-    ' Takes the cable away as a pulled USB cable goes, its COM port with it, and stops.
+    ' Pulls the cable and stops.
     Private Sub Unplug()
-        Syscall.rename(comLink, comLink & ".unplugged")
-        ListCable(False)
+        PlugCable(False)
         Environment.Exit(0)
     End Sub
 
@@ -321,12 +322,9 @@ Module RadioStandIn
     ' comes back with the boot loader answering.
     Private Sub Reset()
         Threading.Thread.Sleep(300)
-        Dim target = New UnixSymbolicLinkInfo(comLink).ContentsPath
-        File.Delete(comLink)
-        ListCable(False)
+        PlugCable(False)
         Threading.Thread.Sleep(1500)
-        Call New UnixSymbolicLinkInfo(comLink).CreateSymbolicLinkTo(target)
-        ListCable(True)
+        PlugCable(True)
     End Sub
 
     Private Sub BootLoader(ByVal c As Char)
