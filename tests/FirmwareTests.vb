@@ -32,6 +32,11 @@ Public Class FirmwareTests
             Next
         Next
         lines.Add("S70500000000FA")
+        Return Write(name, lines)
+    End Function
+
+    ' Writes a firmware file of those lines into the folder.
+    Private Function Write(name As String, lines As List(Of String)) As String
         Dim file = Path.Combine(folder, name)
         IO.File.WriteAllLines(file, lines)
         Return file
@@ -100,9 +105,7 @@ Public Class FirmwareTests
             lines.Add(":" & String.Concat(record.Select(Function(b) b.ToString("X2"))) & ((256 - record.Sum(Function(b) CInt(b)) Mod 256) Mod 256).ToString("X2"))
         Next
         lines.Add(":00000001FF")
-        Dim file = Path.Combine(folder, name)
-        IO.File.WriteAllLines(file, lines)
-        Return file
+        Return Write(name, lines)
     End Function
 
     <Fact>

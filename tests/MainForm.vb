@@ -66,7 +66,6 @@ Public Class MainForm
         Return seen
     End Function
 
-    ' An onForm that answers a file dialog with path (or cancels it with Nothing).
     ' Chooses the model on that row of the Model list, as a user picks it, from the placeholder.
     ' After a radio read the list stays locked until the program starts again, as it does here
     ' for each test.
@@ -78,6 +77,7 @@ Public Class MainForm
                    End Sub)
     End Function
 
+    ' An onForm that answers a file dialog with path (or cancels it with Nothing).
     Public Shared Function FileChoice(path As String) As Action(Of Form)
         Return Sub(f)
                    If path Is Nothing Then f.DialogResult = DialogResult.Cancel : Return

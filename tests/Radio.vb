@@ -19,17 +19,20 @@ Public Class Radio
     ' the cable of a radio stopped before go.
     Public Shared Sub Plug(main As MainForm, model As String, Optional options As String = "")
         [Stop]()
-        For i = 1 To 100
-            If main.Form.lblComStatus.Text <> "Connected" Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
+        Until(Function() main.Form.lblComStatus.Text <> "Connected")
         Start(model, options)
-        For i = 1 To 100
-            If main.Form.lblComStatus.Text = "Connected" AndAlso main.Form.mradioRead.Enabled Then Return
-            Threading.Thread.Sleep(100)
-        Next
+        If Until(Function() main.Form.lblComStatus.Text = "Connected" AndAlso main.Form.mradioRead.Enabled) Then Return
         Assert.Equal("Connected", main.Form.lblComStatus.Text)
     End Sub
+
+    ' Waits until what the program shows holds, for at most tenths of a second; says whether it does.
+    Public Shared Function Until(shown As Func(Of Boolean), Optional tenths As Integer = 100) As Boolean
+        For i = 1 To tenths
+            If shown() Then Return True
+            Threading.Thread.Sleep(100)
+        Next
+        Return False
+    End Function
 
     ' Takes the radio and its cable away, at the end of the tests.
     Public Shared Sub Unplug()

@@ -40,10 +40,7 @@ Public Class RadioTests
         Assert.Single(messages)
         Assert.Contains("Radio is not communicating.", messages(0))
         Radio.Stop()
-        For i = 1 To 50
-            If main.Form.lblComStatus.Text = "Dis-Connected" Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
+        Radio.Until(Function() main.Form.lblComStatus.Text = "Dis-Connected", 50)
         Assert.Equal("Dis-Connected", main.Form.lblComStatus.Text)
         Assert.False(main.Form._menuRadio_0.Enabled)
         Radio.Plug(main, "RQX-411")

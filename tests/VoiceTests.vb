@@ -15,9 +15,7 @@ Public Class VoiceTests
         If Directory.Exists(folder) Then Directory.Delete(folder, True)
         Directory.CreateDirectory(folder)
         Dim alert = Path.Combine(folder, "alert.snd"), sensor = Path.Combine(folder, "sensor.snd")
-        LastPW = ""
-        Radio.Plug(main, "RQX-117M")
-        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
+        ReadRadio()
         ' What opens after the messages dialog, in order.
         Dim next_ As New Queue(Of Action(Of Form))({
             Sub(f) SaveMessage(f, "cmdVoiceAlrt"), MainForm.FileChoice(alert),
@@ -46,8 +44,17 @@ Public Class VoiceTests
         Assert.Equal(saved.Skip(20), File.ReadAllBytes(sensor).Skip(20))
     End Sub
 
+    ' An RQX-117M stand-in, read, with its greeting not yet recorded.
+    Private Sub ReadRadio()
+        LastPW = ""
+        Radio.Plug(main, "RQX-117M")
+        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
+        RadioData.MessageData.GreetingMessageRecorded = False
+    End Sub
+
     ' A WAV file of three seconds of silence.
-    Private Shared Function Wav(file As String) As String
+    Private Shared Function Wav() As String
+        Dim file = Path.Combine(Path.GetTempPath(), "rqx-greeting.wav")
         Using w As New BinaryWriter(IO.File.Create(file))
             w.Write(Text.Encoding.ASCII.GetBytes("RIFF")) : w.Write(36 + 48000) : w.Write(Text.Encoding.ASCII.GetBytes("WAVEfmt "))
             w.Write(16) : w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(8000) : w.Write(16000) : w.Write(CShort(2)) : w.Write(CShort(16))
@@ -58,11 +65,8 @@ Public Class VoiceTests
 
     <Fact>
     Public Sub WavRecordRunsForTheFilesLength()
-        Dim sound = Wav(Path.Combine(Path.GetTempPath(), "rqx-greeting.wav"))
-        LastPW = ""
-        Radio.Plug(main, "RQX-117M")
-        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
-        RadioData.MessageData.GreetingMessageRecorded = False
+        Dim sound = Wav()
+        ReadRadio()
         Dim took As TimeSpan
         Dim messages = main.Run(Sub() main.Form.mEditMessages.PerformClick(),
                                 Sub(f)
@@ -85,11 +89,8 @@ Public Class VoiceTests
 
     <Fact>
     Public Sub NotASoundFileACancelledChoiceAndARadioNeverReadyRecordNothing()
-        Dim sound = Wav(Path.Combine(Path.GetTempPath(), "rqx-greeting.wav"))
-        LastPW = ""
-        Radio.Plug(main, "RQX-117M")
-        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
-        RadioData.MessageData.GreetingMessageRecorded = False
+        Dim sound = Wav()
+        ReadRadio()
         Dim next_ As New Queue(Of Action(Of Form))({
             MainForm.FileChoice(sound),
             Sub(f) DirectCast(f, diaRecMsg).cmdRecordWav.PerformClick(), MainForm.FileChoice(Nothing),
