@@ -10,7 +10,7 @@ mkdir -p "$work"
 
 setup() {
   local need=""
-  for p in mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils xdg-utils mupdf socat pulseaudio libasound2-plugins xdotool; do
+  for p in mono-complete xvfb xauth cups printer-driver-cups-pdf poppler-utils xdg-utils mupdf socat pulseaudio libasound2-plugins xdotool openbox; do
     dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
   done
   if [ -n "$need" ]; then
@@ -63,11 +63,15 @@ case "${1:-start}" in
     setup
     dotnet build "$here/stubs/RadioStandIn/RadioStandIn.vbproj" -c Release -v q -nologo
     cd "$work"
+    # A window manager on the display (openbox refuses to start where one runs already): Mono's
+    # Windows Forms leaves it to one to give the keyboard back to a window when a dialog closes.
+    openbox >/dev/null 2>&1 & wm=$!
+    trap 'kill $wm 2>/dev/null' EXIT
     if [ "${1:-}" = "--radio" ]; then
       socat pty,raw,echo=0,link=COM7 pty,raw,echo=0,link=radio7 & socat=$!
       sleep 1
       mono "$here/stubs/RadioStandIn/bin/Release/net48/RadioStandIn.exe" radio7 7 "$2" "${@:3}" & radio=$!
-      trap 'kill $radio; sleep 1; kill $socat' EXIT
+      trap 'kill $radio; sleep 1; kill $socat; kill $wm 2>/dev/null' EXIT
     fi
     mono "$here/src/bin/Release/net48/RQXPCPS.exe"
     ;;
