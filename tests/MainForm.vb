@@ -96,11 +96,15 @@ Public Class MainForm
         Return all
     End Function
 
-    ' As frmMain_FormClosing does without a cable: stops the cable search.
+    ' As frmMain_FormClosing does without a cable: stops the cable search, once the form's
+    ' messages have stopped, so that no device change starts it again.
     Public Sub Dispose() Implements IDisposable.Dispose
-        CurrComPort = -1
-        Radio.Unplug()
         Form.Invoke(Sub() Application.ExitThread())
+        Radio.Unplug()
+        Dim search = CType(GetType(frmMain).GetField("Thread", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Form), Thread)
+        Do
+            CurrComPort = -1
+        Loop Until search.Join(100)
     End Sub
 End Class
 
