@@ -343,7 +343,7 @@ LookupTableSet:
 				' ANI flags &H20 and &H30 are ORed into the same byte.
 				Temp_RadioData.ChanStruct(SP, 6) = Temp_RadioData.ChanStruct(SP, 6) Or &H20
 				Temp_RadioData.ANIList(SP).NumDigits = CByte(Len(rtbDTMF.Text))
-				For b = 0 To Len(rtbDTMF.Text)
+				For b = 0 To Len(rtbDTMF.Text) - 1
 					' Each digit becomes its position in "0123456789*#ABCD" minus one: '0' gives
 					' 0, '*' gives 10, 'D' gives 15. A character not in that list gives -1, and
 					' CByte then raises.
