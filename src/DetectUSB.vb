@@ -54,6 +54,8 @@ Public Class DetectUSB
 
             If InStr(inst, "VID_0425&PID_041C") <> 0 Then
 
+                If myManagementObjectCollection2 IsNot Nothing Then myManagementObjectCollection2.Dispose()
+                If MyManagementObjectSearcher2 IsNot Nothing Then MyManagementObjectSearcher2.Dispose()
                 MyManagementObjectSearcher2 = New ManagementObjectSearcher("Select * From Win32_PnPEntity Where DeviceID = '" & inst & "'")
                 myManagementObjectCollection2 = MyManagementObjectSearcher2.Get
 
@@ -77,6 +79,10 @@ Public Class DetectUSB
         Next
         Searching4Com = 0
 FindPorts2Exit:
+        If myManagementObjectCollection2 IsNot Nothing Then myManagementObjectCollection2.Dispose()
+        If MyManagementObjectSearcher2 IsNot Nothing Then MyManagementObjectSearcher2.Dispose()
+        myManagementObjectCollection.Dispose()
+        Searcher.Dispose()
         FindPorts2 = Found4USB
     End Function
 

@@ -6,6 +6,7 @@
 Namespace System.Management
 
     Public Class ManagementObjectSearcher
+        Implements IDisposable
         Private ReadOnly queryString As String
 
         Public Sub New(ByVal query As String)
@@ -40,10 +41,18 @@ Namespace System.Management
             Next
             Return result
         End Function
+
+        ' A query holds nothing open here, so there is nothing to release.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class ManagementObjectCollection
         Inherits List(Of ManagementObject)
+        Implements IDisposable
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class ManagementObject
