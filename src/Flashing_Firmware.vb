@@ -69,8 +69,10 @@ Module Flashing_Firmware
                     StartAddress = hex2num(UCase(Mid(SRecContainer, 5, 6)))
                     If StartAddress < 0 OrElse StartAddress + record_len - 1 > UBound(Srec_image) Then
                         MsgBox("Address out of range at line =" & Str(NumRecords) & ". Address =0x" & Hex(StartAddress))
+                        Diskin.Close()
                         Exit Function
                     End If
+                    AddressVal = StartAddress
                     recordchecksum = hex2num(Mid(SRecContainer, 3, 2)) + hex2num(Mid(SRecContainer, 5, 2)) + hex2num(Mid(SRecContainer, 7, 2)) + hex2num(Mid(SRecContainer, 9, 2))
                     Count = 0
                     For i = 0 To record_len - 1
@@ -89,6 +91,7 @@ Module Flashing_Firmware
                     recordchecksum = (recordchecksum + buffvalue + 1) And &HFF
                     If recordchecksum <> 0 Then
                         MsgBox("Failed Checksum at line =" & Str(NumRecords) & ". Address =0x" & Hex(AddressVal))
+                        Diskin.Close()
                         Exit Function
                     End If
 
@@ -105,6 +108,7 @@ Module Flashing_Firmware
                     End If
                     If StartAddress < 0 OrElse StartAddress + record_len - 1 > UBound(Srec_image) Then
                         MsgBox("Address out of range at line =" & Str(NumRecords) & ". Address =0x" & Hex(StartAddress))
+                        Diskin.Close()
                         Exit Function
                     End If
 
@@ -128,6 +132,7 @@ Module Flashing_Firmware
                     recordchecksum = (recordchecksum + buffvalue + 1) And &HFF
                     If recordchecksum <> 0 Then
                         MsgBox("Failed Checksum at line =" & Str(NumRecords) & ". Address =0x" & Hex(AddressVal))
+                        Diskin.Close()
                         Exit Function
                     End If
                 End If
@@ -190,11 +195,13 @@ Module Flashing_Firmware
                     'That is where we stash the message
                     record_len = hex2num(Mid(SRecContainer, 3, 2)) - 4
                     'Address of Application starts in &H8000 for kl27 16Bytes in flash for CRC
-                    StartAddress = hex2num(UCase(Mid(SRecContainer, 6, 7)))
+                    StartAddress = hex2num(UCase(Mid(SRecContainer, 5, 6)))
                     If StartAddress < 0 OrElse StartAddress + record_len - 1 > UBound(Srec_image) Then
                         MsgBox("Address out of range at line =" & Str(NumRecords) & ". Address =0x" & Hex(StartAddress))
+                        Diskin.Close()
                         Exit Function
                     End If
+                    AddressVal = StartAddress
                     recordchecksum = hex2num(Mid(SRecContainer, 3, 2)) + hex2num(Mid(SRecContainer, 5, 2)) + hex2num(Mid(SRecContainer, 7, 2)) + hex2num(Mid(SRecContainer, 9, 2))
                     Count = 0
                     For i = 0 To record_len - 1
@@ -213,6 +220,7 @@ Module Flashing_Firmware
                     recordchecksum = (recordchecksum + buffvalue + 1) And &HFF
                     If recordchecksum <> 0 Then
                         MsgBox("Failed Checksum at line =" & Str(NumRecords) & ". Address =0x" & Hex(AddressVal))
+                        Diskin.Close()
                         Exit Function
                     End If
 
@@ -229,6 +237,7 @@ Module Flashing_Firmware
                     End If
                     If StartAddress < 0 OrElse StartAddress + record_len - 1 > UBound(Srec_image) Then
                         MsgBox("Address out of range at line =" & Str(NumRecords) & ". Address =0x" & Hex(StartAddress))
+                        Diskin.Close()
                         Exit Function
                     End If
 
@@ -258,6 +267,7 @@ Module Flashing_Firmware
                     recordchecksum = (recordchecksum + buffvalue + 1) And &HFF
                     If recordchecksum <> 0 Then
                         MsgBox("Failed Checksum at line =" & Str(NumRecords) & ". Address =0x" & Hex(AddressVal))
+                        Diskin.Close()
                         Exit Function
                     End If
                 End If
@@ -817,6 +827,7 @@ Module Flashing_Firmware
                 MsgBox("Failed to program sector 0x" & Right("00000000" & Hex(address), 8))
                 address = address - 1024
                 write_failed_count = write_failed_count + 1
+                FileClose(3, 33)
                 Exit Function
             Else
                 write_failed_count = 0
@@ -977,6 +988,7 @@ Module Flashing_Firmware
                 MsgBox("Failed to program sector 0x" & temp)
                 address = address - 1024
                 write_failed_count = write_failed_count + 1
+                FileClose(3, 33)
                 Exit Function
             Else
                 write_failed_count = 0
@@ -1367,6 +1379,7 @@ boot_loop:
                 'The code below needs to be changed if we pass srec's with different boot code... but since we are processing a binary it must be our own boot code..
                 SendCommandToRadio("9", 0, Echo, 6)
                 MsgBox("Radio Firmware Update Complete. Radio has been turned off.", MsgBoxStyle.OkOnly, "Firmware Update")
+                UpgradeFirmware_KL27 = True
                 Exit Function
             End If
 
@@ -1463,6 +1476,7 @@ boot_loop:
                 'The code below needs to be changed if we pass srec's with different boot code... but since we are processing a binary it must be our own boot code..
                 SendCommandToRadio("9", 0, Echo, 6)
                 MsgBox("Radio Firmware Update Complete. Radio has been turned off.", MsgBoxStyle.OkOnly, "Firmware Update")
+                UpgradeFirmware_KL25 = True
                 Exit Function
             End If
 
@@ -1548,7 +1562,8 @@ boot_loop:
                 'The code below needs to be changed if we pass srec's with different boot code... but since we are processing a binary it must be our own boot code..
                 SendCommandToRadio("9", 0, Echo, 6)
                 MsgBox("Radio Firmware Update Complete. Radio has been turned off.", MsgBoxStyle.OkOnly, "Firmware Update")
-                Exit Function
+                UpgradeFirmware_CY8C6 = True
+                Exit Do
             End If
 
             'Catch error msg and leave
@@ -1621,7 +1636,7 @@ boot_loop:
                 'Detect Radio type from file, write in right address.. NXDN
                 If RadioType = 41 Then
                     If RadioMOtorola = "RADIOTYPE=RQX-117NX" Then
-                        For i = 0 To 38000
+                        For i = 0 To UBound(NXDN_Srec_image, 1)
                             For recordchecksum = 0 To 3
                                 NXDN_Srec_image(i, recordchecksum) = &HFF
                             Next
@@ -1676,7 +1691,7 @@ boot_loop:
                         If RadioMOtorola = "RADIOTYPE=RQX_DMR_PWM" Then
                             'LF & CF (System file folder)
                             'cleans space for a new firmware upgrade if needed
-                            For i = 0 To 38000
+                            For i = 0 To UBound(DMR_Srec_image, 1)
                                 For recordchecksum = 0 To 3
                                     DMR_Srec_image(i, recordchecksum) = &HFF
                                 Next
@@ -1741,7 +1756,7 @@ boot_loop:
 
                             'LF & CF (System file folder)
                             'cleans space for a new firmware upgrade if needed
-                            For i = 0 To 38000
+                            For i = 0 To UBound(DMR_Srec_image, 1)
                                 For recordchecksum = 0 To 3
                                     DMR_Srec_image(i, recordchecksum) = &HFF
                                 Next
