@@ -2080,7 +2080,7 @@ Partial Module Globals
         RadioList(58).Name = "RQX-427-XT".ToCharArray()
         RadioList(58).fwrev = 54.01
         RadioList(58).DropDownPos = 21
-        RadioList(58).ID_Num = 18
+        RadioList(58).ID_Num = 58
         RadioList(58).RadioType = 54
         RadioList(58).ModelInfo = 15
         RadioList(58).Band = 0
@@ -2088,7 +2088,7 @@ Partial Module Globals
         RadioList(58).ProcType = 6 '1,2,3,4,5,6
         RadioList(58).Compand = 1  '0 = No, 1 = Yes 
         RadioList(58).MemMapId = 45
-        RadioList(58).FamilyType = EE_TX_QC1 '5    '1,2,4,5
+        RadioList(58).FamilyType = 54 '5    '1,2,4,5
         RadioList(58).PWR_adj = 0
         RadioList(58).NFreqTable = 114
         RadioList(58).EepromBytes = 1024
