@@ -154,7 +154,7 @@ Partial Module Globals
 
         ' This picks the entry with the highest fwrev at this drop-down position. Entries with
         ' fwrev at or below 0 are never picked, and on equal fwrev the first one wins.
-        For i = 0 To 92
+        For i = 0 To 93
             If RadioList(i).DropDownPos = Index Then
                 If RadioList(i).fwrev > temp_fwrev Then
                     temp_fwrev = RadioList(i).fwrev
