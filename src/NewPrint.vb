@@ -154,7 +154,7 @@ Module NewPrint
                     .AppendText(dataline + vbNewLine)
                 End If
                 dataline = RadioData.UserPrefs.CALLTONEDuration / 16
-                If dataline >= "7.96" Then
+                If CDbl(dataline) >= 7.96 Then
                     dataline = "CALL TONE DURATION:" + Space(30 - Len("CALL TONE DURATION:")) + "8" + SEC
                 Else
                     ' The duration is stored in sixteenths of a second and rounded to two places.
@@ -175,7 +175,7 @@ Module NewPrint
             ' "YES" or "NO", which is what this test relies on.
             If BoolYesNo(RadioData.UserPrefs.PSEB) = "YES" Then
                 dataline = RadioData.UserPrefs.PWRSTRBOFFTIM / 32
-                If dataline > "7.96" Then
+                If CDbl(dataline) > 7.96 Then
                     dataline = "8"
                 Else
                     ' The off time is stored in thirty-seconds of a second. For example, 48 gives
@@ -573,8 +573,8 @@ Module NewPrint
             If (RadioData.ChanStruct(0, 6) And &H30) = &H30 Or RadioData.UserPrefs.InbandSignal = &H30 Then
                 dataline = vbNewLine & "ID CODE FREQUENCY TABLE "
                 .AppendText(dataline & (StrDup(CHtextwidth - Len(dataline), "_")) & vbNewLine)
-                ' The table has three rows of four columns at 20-character steps. It prints
-                ' indices 0-2, 4-6, 8-10 and 12-14, and index 14 is labelled REPEAT.
+                ' The table has four rows at 20-character steps, four columns across but three in
+                ' the last row. It prints indices 0-14, and index 14 is labelled REPEAT.
                 dataline = Space(2) & "0       " & CStr(RadioData.IDCodeTable.IDCODE(0))
                 dataline2 = dataline & Space(20 - Len(dataline)) & "4       " & CStr(RadioData.IDCodeTable.IDCODE(4))
                 Dim dataline3 = dataline2 & Space(40 - Len(dataline2)) & "8       " & CStr(RadioData.IDCodeTable.IDCODE(8))
@@ -590,6 +590,10 @@ Module NewPrint
                 dataline3 = dataline2 & Space(40 - Len(dataline2)) & "A       " & CStr(RadioData.IDCodeTable.IDCODE(10))
                 dataline4 = dataline3 & Space(60 - Len(dataline3)) & "REPEAT  " & CStr(RadioData.IDCodeTable.IDCODE(14))
                 .AppendText(dataline4 + vbNewLine)
+                dataline = Space(2) & "3       " & CStr(RadioData.IDCodeTable.IDCODE(3))
+                dataline2 = dataline & Space(20 - Len(dataline)) & "7       " & CStr(RadioData.IDCodeTable.IDCODE(7))
+                dataline3 = dataline2 & Space(40 - Len(dataline2)) & "B       " & CStr(RadioData.IDCodeTable.IDCODE(11))
+                .AppendText(dataline3 + vbNewLine)
                 If RadioData.IDCodeTable.IDDelay > "7960" Then
                     dataline = Space(2) & "LEAD IN DELAY:" + Space(30 - Len("LEAD IN DELAY:")) + "8000"
                 Else
@@ -654,6 +658,7 @@ Module NewPrint
             e.HasMorePages = False
             j = 0
         End If
+        Printfont.Dispose()
     End Sub
 
     Private Sub PrintAnalogFreq(ByRef data As t_ConvChnl, ByRef PQC As t_PQCinfo)
@@ -738,7 +743,7 @@ Module NewPrint
                     .AppendText(dataline + vbNewLine)
                     dataline = Space(2) + "SQUELCH TYPE:" + Space(30 - Len(Space(2) & "SQUELCH TYPE:")) & data.SQType
                     .AppendText(dataline + vbNewLine)
-                    If (RadioData.NXDNPrefs.NXDN_CD_Mode = 0) Then
+                    If (RadioData.NXDNPrefs.NXDN_CD_Mode <> 2) Then
                         dataline = Space(2) & UCase("Receiver Power Save Mode") & ":" & Space(30 - Len(Space(2) & UCase("Receiver Power Save Mode") & ":")) & UCase("On with Sync")
                     ElseIf (RadioData.NXDNPrefs.NXDN_CD_Mode = 2) Then
                         dataline = Space(2) & UCase("Receiver Power Save Mode") & ":" & Space(30 - Len(Space(2) & UCase("Receiver Power Save Mode") & ":")) & UCase("Always On")
