@@ -187,7 +187,7 @@ Module Range
             CompareMinMax = True
         Else
             ' Out of range in either direction clears the field and brings frmMain forward.
-            If field.Text > thisMax Then
+            If Val(field.Text) > thisMax Then
                 field.ForeColor = Color.Red
                 MsgBox("Value must be between " & thisMin & " and " & thisMax, vbExclamation, "Out of Range!")
                 field.ForeColor = Color.Black
@@ -195,7 +195,7 @@ Module Range
                 field.Text = ""
                 CompareMinMax = False
                 frmMain.Show()
-            ElseIf field.Text < thisMin Then
+            ElseIf Val(field.Text) < thisMin Then
                 field.ForeColor = Color.Red
                 MsgBox("Value must be between " & thisMin & " and " & thisMax, vbExclamation, "Out of Range!")
                 field.ForeColor = Color.Black
