@@ -102,7 +102,16 @@ Public Class diaRecMsg
         Timer1.Start()
         Do
             Application.DoEvents()
-        Loop While Not (Rdy2Rec Or RecordErrorTimer > 400)
+        Loop While Not (Rdy2Rec Or RecordErrorTimer > 400 Or Not Timer1.Enabled)
+
+        ' Timer1 stops without Rdy2Rec only when the form is closing, which already sent "0".
+        If Not (Rdy2Rec Or RecordErrorTimer > 400) Then
+            If NXDN_model Then
+                ResetMicGain()
+            End If
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         If RecordErrorTimer > 400 Then
             Timer1.Stop()
