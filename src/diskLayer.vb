@@ -49,6 +49,7 @@ Module DiskLayer
         Return True
 
 error_handler:
+        FileClose(fileNumber)
         Return False
 
     End Function
@@ -287,6 +288,7 @@ error_handler:
         AudioData.Buf = ByteBuffer2
         FilePut(fileNumber, AudioData)
         FileClose(fileNumber)
+        Succesful = True
 
         Return Succesful
 
@@ -303,7 +305,7 @@ error_handler:
             FileOpen(fileNumber, AudioFilename, OpenMode.Binary, OpenAccess.Read)
         Catch ex As Exception
             MsgBox("Can not access " & AudioFilename & " " & ex.Message)
-            FileClose(1)
+            FileClose(fileNumber)
             Exit Sub
         End Try
 
