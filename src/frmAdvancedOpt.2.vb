@@ -133,7 +133,7 @@ Partial Friend Class frmAdvancedOpt
 			rtbDecode1stTone.Text = System.Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Tone1, 1)
 			rtbDecode2ndTone.Text = System.Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Tone2, 1)
 			rtbDecode1stDur.Text = System.Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Duration1 / 32, 2)
-			rtbDecode2ndDur.Text = System.Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Duration1 / 32, 2)
+			rtbDecode2ndDur.Text = System.Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Duration2 / 32, 2)
 			' Table values are fixed, so the panel is locked while a table entry is selected.
 			pnlSecondaryTones.Enabled = False
 			' These check boxes are reloaded from the stored settings only when a table entry is
@@ -190,7 +190,7 @@ Partial Friend Class frmAdvancedOpt
 			rtbEncode1stTone.Text = System.Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Tone1, 1)
 			rtbEncode2ndTone.Text = System.Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Tone2, 1)
 			rtbEncode1stDur.Text = System.Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Duration1 / 32, 2)
-			rtbEncode2ndDur.Text = System.Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Duration1 / 32, 2)
+			rtbEncode2ndDur.Text = System.Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Duration2 / 32, 2)
 			' Table values are fixed, so the encode panel is locked while a table entry is
 			' selected.
 			pnlPrimaryTones.Enabled = False
