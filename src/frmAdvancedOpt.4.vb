@@ -165,14 +165,14 @@ Partial Friend Class frmAdvancedOpt
 					rtb_Leave(rtbDecode2ndDur, New System.EventArgs())
 				End If
 				'write 2-tone info from form to Temp_RadioData
-				If Val(rtbEncodeAllCallTone.Text) <> 0 Or rtbEncodeAllCallTone.Text <> "" Then
+				If Val(rtbEncodeAllCallTone.Text) <> 0 AndAlso rtbEncodeAllCallTone.Text <> "" Then
 					' The tone is stored as 3000000 divided by the entered value. For example,
-					' 1000 stores 3000 and 1500 stores 2000. The test passes for any non-blank
-					' text.
+					' 1000 stores 3000 and 1500 stores 2000. The test passes only for non-blank
+					' text with a nonzero value.
 					Temp_RadioData.PQCinfo(SP).ToneAll = 3000000 / rtbEncodeAllCallTone.Text
 				End If
 				If rtbEncodeAllCallDur.Text <> "" Then
-					If rtbEncodeAllCallDur.Text > "7.96" Then
+					If CDbl(rtbEncodeAllCallDur.Text) > 7.96 Then
 						' The cap is 7.96 × 32 = 254.72.
 						Temp_RadioData.PQCinfo(SP).DurationAll = "7.96" * CSng(32)
 					Else
@@ -181,13 +181,13 @@ Partial Friend Class frmAdvancedOpt
 						Temp_RadioData.PQCinfo(SP).DurationAll = rtbEncodeAllCallDur.Text * CDbl(32) 'calculation borrowed from frmRadioInfo
 					End If
 				End If
-				' Unlike the All Call tone, this tone is only written when Val is nonzero. A blank
+				' Like the All Call tone, this tone is only written when Val is nonzero. A blank
 				' or zero entry leaves the previous Tone1 in place.
 				If Val(rtbEncode1stTone.Text) <> 0 Then
 					Temp_RadioData.PQCinfo(SP).Tone1 = 3000000 / rtbEncode1stTone.Text
 				End If
 				If rtbEncode1stDur.Text <> "" Then
-					If rtbEncode1stDur.Text > "7.96" Then
+					If CDbl(rtbEncode1stDur.Text) > 7.96 Then
 						Temp_RadioData.PQCinfo(SP).Duration1 = "7.96" * CSng(32)
 					Else
 						Temp_RadioData.PQCinfo(SP).Duration1 = rtbEncode1stDur.Text * CDbl(32) 'calculation borrowed from frmRadioInfo
@@ -197,7 +197,7 @@ Partial Friend Class frmAdvancedOpt
 					Temp_RadioData.PQCinfo(SP).Tone2 = 3000000 / rtbEncode2ndTone.Text
 				End If
 				If rtbEncode2ndDur.Text <> "" Then
-					If rtbEncode2ndDur.Text > "7.96" Then
+					If CDbl(rtbEncode2ndDur.Text) > 7.96 Then
 						Temp_RadioData.PQCinfo(SP).Duration2 = "7.96" * CSng(32)
 					Else
 						Temp_RadioData.PQCinfo(SP).Duration2 = rtbEncode2ndDur.Text * CDbl(32) 'calculation borrowed from frmRadioInfo
@@ -242,21 +242,21 @@ Partial Friend Class frmAdvancedOpt
 				' The secondary decode tones are written only when the secondary table index is 0.
 				' Any other table leaves Sec_Tone1/2 and Sec_Duration1/2 untouched.
 				If cmbIDCode2.SelectedIndex = 0 Then
-					If Val(rtbDecode1stTone.Text) <> 0 Or rtbDecode1stTone.Text <> "" Then
+					If Val(rtbDecode1stTone.Text) <> 0 AndAlso rtbDecode1stTone.Text <> "" Then
 						Temp_RadioData.PQCinfo(SP).Sec_Tone1 = 3000000 / rtbDecode1stTone.Text
 					End If
 					If rtbDecode1stDur.Text <> "" Then
-						If rtbDecode1stDur.Text > "7.96" Then
+						If CDbl(rtbDecode1stDur.Text) > 7.96 Then
 							Temp_RadioData.PQCinfo(SP).Sec_Duration1 = "7.96" * CSng(32)
 						Else
 							Temp_RadioData.PQCinfo(SP).Sec_Duration1 = rtbDecode1stDur.Text * CDbl(32) 'calculation borrowed from frmRadioInfo
 						End If
 					End If
-					If Val(rtbDecode2ndTone.Text) <> 0 Or rtbDecode2ndTone.Text <> "" Then
+					If Val(rtbDecode2ndTone.Text) <> 0 AndAlso rtbDecode2ndTone.Text <> "" Then
 						Temp_RadioData.PQCinfo(SP).Sec_Tone2 = 3000000 / rtbDecode2ndTone.Text
 					End If
 					If rtbDecode2ndDur.Text <> "" Then
-						If rtbDecode2ndDur.Text > "7.96" Then
+						If CDbl(rtbDecode2ndDur.Text) > 7.96 Then
 							Temp_RadioData.PQCinfo(SP).Sec_Duration2 = "7.96" * CSng(32)
 						Else
 							Temp_RadioData.PQCinfo(SP).Sec_Duration2 = rtbDecode2ndDur.Text * CDbl(32) 'calculation borrowed from frmRadioInfo
