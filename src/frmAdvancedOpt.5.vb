@@ -321,6 +321,7 @@ Partial Friend Class frmAdvancedOpt
         SetScreen()
         Return True
 errSub:
+        MsgBox("Unable to load all decode settings: " & Err.Description, MsgBoxStyle.Exclamation)
         Return False
     End Function
 
