@@ -330,7 +330,7 @@ Partial Friend Class frmConvChnl
             End If
 
             'Digital Call Type
-            If RadioData.NXDNPrefs.CallType(SP) < 1 Or RadioData.NXDNPrefs.CallType(SP) = 2 Or RadioData.NXDNPrefs.CallType(SP) > 4 Then
+            If RadioData.NXDNPrefs.CallType(SP) < 1 Or RadioData.NXDNPrefs.CallType(SP) = 2 Or RadioData.NXDNPrefs.CallType(SP) = 3 Or RadioData.NXDNPrefs.CallType(SP) > 4 Then
                 MsgBox("Radio Call Type is out of range! Call Type is being set to Off.", MsgBoxStyle.Critical, "Bad Call Type!")
 
                 RadioData.NXDNPrefs.CallType(SP) = 1
