@@ -194,6 +194,7 @@ Partial Friend Class frmConvChnl
 		Next I
 
 		If IsNumeric(rawfreqstring) Then
+			If (InStr(rawfreqstring, ",")) > 0 Then rawfreqstring = Mid(rawfreqstring, 1, 3) & "." & Mid(rawfreqstring, 5)
 
 			If VHFmodel Then
 				' The step checks work in whole hertz: 150.0025 MHz becomes 150002500 Hz.
@@ -216,12 +217,12 @@ Partial Friend Class frmConvChnl
 					' the decimal point, so "150,0025" becomes "150.0025".
 					If (InStr(sender.Text, ",")) > 0 Then sender.Text = Mid(sender.Text, 1, 3) & "." & Mid(sender.Text, 5)
 					' The six decimal places show the frequency to 1 Hz.
-					sender.Text = Format(Val(sender.Text), "###.000000")
+					sender.Text = Format(Val(rawfreqstring), "###.000000")
 				ElseIf remainder12ths = 0 Then
 					' A value on the 3.125 kHz grid but off the main step is kept only on models
 					' flagged Narr_3125_Model. Otherwise it is rejected.
 					If Narr_3125_Model Then
-						sender.Text = Format(Val(sender.Text), "###.000000")
+						sender.Text = Format(Val(rawfreqstring), "###.000000")
 					Else
 						MsgBox("The frequency entered, " & sender.Text & ", is not a valid frequency.", MsgBoxStyle.Exclamation, "Invalid Frequency")
 						' A rejected entry puts back the text saved when the box was entered or
@@ -251,10 +252,10 @@ Partial Friend Class frmConvChnl
 
 				If remainder10ths = 0 Then
 					If (InStr(sender.Text, ",")) > 0 Then sender.Text = Mid(sender.Text, 1, 3) & "." & Mid(sender.Text, 5)
-					sender.Text = Format(Val(sender.Text), "###.000000")
+					sender.Text = Format(Val(rawfreqstring), "###.000000")
 				ElseIf remainder12ths = 0 Then
 					If Narr_3125_Model Then
-						sender.Text = Format(Val(sender.Text), "###.000000")
+						sender.Text = Format(Val(rawfreqstring), "###.000000")
 					Else
 						MsgBox("The frequency entered, " & sender.Text & ", is not a valid frequency.", MsgBoxStyle.Exclamation, "Invalid Frequency")
 						sender.Text = OldValue
