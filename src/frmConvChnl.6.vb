@@ -36,7 +36,7 @@ Partial Class frmConvChnl
                 ' the call type index is not 2.
                 If Not (sender.text = "65535") Then
                     If Not (sender.text = "") Then
-                        If Not (Val(sender.Text = 0) = 0) Then sender.Text = ""
+                        If Not IsNumeric(sender.Text) Then sender.Text = ""
                     End If
                     Select Case sender.text
 
@@ -71,7 +71,7 @@ Partial Class frmConvChnl
                 ' call type index 2 is selected.
                 If Not (sender.text = "16777215") Then
                     If Not (sender.text = "") Then
-                        If Not (Val(sender.Text = 0) = 0) Then sender.Text = ""
+                        If Not IsNumeric(sender.Text) Then sender.Text = ""
                     End If
                     Select Case sender.text
                         Case "0", "", vbLf
@@ -97,7 +97,7 @@ Partial Class frmConvChnl
 
             Case "rtbRXGroupVoice"
                 If Not (sender.text = "") Then
-                    If Not (Val(sender.Text = 0) = 0) Then sender.Text = ""
+                    If Not IsNumeric(sender.Text) Then sender.Text = ""
                 End If
                 Select Case sender.text
                     Case vbLf
