@@ -79,6 +79,7 @@ Friend Class frmIDFreqTable
 
         ' The boxes are filled from this working record, not from RadioData.
         Temp_RadioData = RadioData
+        Temp_RadioData.IDCodeTable.IDCODE = RadioData.IDCodeTable.IDCODE.Clone()
         freq_table_init()
 
         Me.Show()
@@ -120,9 +121,9 @@ Friend Class frmIDFreqTable
         rtbIDCode_D.SelectionAlignment = HorizontalAlignment.Center
         rtbIDCode_Repeat.Text = Temp_RadioData.IDCodeTable.IDCODE(14)
         rtbIDCode_Repeat.SelectionAlignment = HorizontalAlignment.Center
-        ' Any stored delay above 7960 is shown as 8000, the top of the range in the tooltip. This
+        ' Any stored delay of 7960 or above is shown as 8000, the top of the range in the tooltip. This
         ' pairs with the clamp in cmdOK_Click.
-        If Temp_RadioData.IDCodeTable.IDDelay > "7960" Then
+        If Temp_RadioData.IDCodeTable.IDDelay >= "7960" Then
             rtbLeadDelay.Text = "8000"
         Else
             rtbLeadDelay.Text = (Temp_RadioData.IDCodeTable.IDDelay)
@@ -165,7 +166,7 @@ Friend Class frmIDFreqTable
         ' OldValue is the rollback value for Escape and for a failed range check.
         OldValue = sender.Text
     End Sub
-    Private Sub rtb_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rtbIDCode_0.KeyDown, rtbIDCode_1.KeyDown, rtbIDCode_2.KeyDown, rtbIDCode_3.KeyDown, rtbIDCode_4.KeyDown, rtbIDCode_5.KeyDown, rtbIDCode_6.KeyDown, rtbIDCode_7.KeyDown, rtbIDCode_8.KeyDown, rtbIDCode_9.KeyDown, rtbIDCode_A.KeyDown, rtbIDCode_B.KeyDown, rtbIDCode_C.KeyDown, rtbIDCode_D.KeyDown, rtbIDCode_Repeat.KeyDown, rtbLeadDelay.KeyDown
+    Private Sub rtb_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rtbIDCode_0.KeyDown, rtbIDCode_1.KeyDown, rtbIDCode_2.KeyDown, rtbIDCode_3.KeyDown, rtbIDCode_4.KeyDown, rtbIDCode_5.KeyDown, rtbIDCode_6.KeyDown, rtbIDCode_7.KeyDown, rtbIDCode_8.KeyDown, rtbIDCode_9.KeyDown, rtbIDCode_A.KeyDown, rtbIDCode_B.KeyDown, rtbIDCode_C.KeyDown, rtbIDCode_D.KeyDown, rtbIDCode_Repeat.KeyDown, rtbLeadDelay.KeyDown, rtbToneDuration.KeyDown
         ' MyLength keeps the box's real limit while Return shrinks it.
         MyLength = sender.MaxLength
         ' On Return the box's limit is cut to its current length so the line break can't be
@@ -173,7 +174,7 @@ Friend Class frmIDFreqTable
         If e.KeyCode = System.Windows.Forms.Keys.Return Then sender.MaxLength = sender.TextLength
     End Sub
 
-    Private Sub rtb_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbIDCode_0.KeyPress, rtbIDCode_1.KeyPress, rtbIDCode_2.KeyPress, rtbIDCode_3.KeyPress, rtbIDCode_4.KeyPress, rtbIDCode_5.KeyPress, rtbIDCode_6.KeyPress, rtbIDCode_7.KeyPress, rtbIDCode_8.KeyPress, rtbIDCode_9.KeyPress, rtbIDCode_A.KeyPress, rtbIDCode_B.KeyPress, rtbIDCode_C.KeyPress, rtbIDCode_D.KeyPress, rtbIDCode_Repeat.KeyPress, rtbLeadDelay.KeyPress
+    Private Sub rtb_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbIDCode_0.KeyPress, rtbIDCode_1.KeyPress, rtbIDCode_2.KeyPress, rtbIDCode_3.KeyPress, rtbIDCode_4.KeyPress, rtbIDCode_5.KeyPress, rtbIDCode_6.KeyPress, rtbIDCode_7.KeyPress, rtbIDCode_8.KeyPress, rtbIDCode_9.KeyPress, rtbIDCode_A.KeyPress, rtbIDCode_B.KeyPress, rtbIDCode_C.KeyPress, rtbIDCode_D.KeyPress, rtbIDCode_Repeat.KeyPress, rtbLeadDelay.KeyPress, rtbToneDuration.KeyPress
         Select Case e.KeyChar
             ' Backspace is let through unchanged.
             Case Chr(Keys.Back)
@@ -197,7 +198,7 @@ Friend Class frmIDFreqTable
         End Select
         sender.SelectionAlignment = HorizontalAlignment.Center
     End Sub
-    Private Sub rtb_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbIDCode_0.Leave, rtbIDCode_1.Leave, rtbIDCode_2.Leave, rtbIDCode_3.Leave, rtbIDCode_4.Leave, rtbIDCode_5.Leave, rtbIDCode_6.Leave, rtbIDCode_7.Leave, rtbIDCode_8.Leave, rtbIDCode_9.Leave, rtbIDCode_A.Leave, rtbIDCode_B.Leave, rtbIDCode_C.Leave, rtbIDCode_D.Leave, rtbIDCode_Repeat.Leave, rtbLeadDelay.Leave
+    Private Sub rtb_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbIDCode_0.Leave, rtbIDCode_1.Leave, rtbIDCode_2.Leave, rtbIDCode_3.Leave, rtbIDCode_4.Leave, rtbIDCode_5.Leave, rtbIDCode_6.Leave, rtbIDCode_7.Leave, rtbIDCode_8.Leave, rtbIDCode_9.Leave, rtbIDCode_A.Leave, rtbIDCode_B.Leave, rtbIDCode_C.Leave, rtbIDCode_D.Leave, rtbIDCode_Repeat.Leave, rtbLeadDelay.Leave, rtbToneDuration.Leave
 
         If MyLength Then sender.maxlength = MyLength
         If Range.CompareMinMaxRTB(sender) Then
