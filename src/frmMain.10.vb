@@ -38,10 +38,11 @@ Partial Public Class frmMain
 
         Select Case sender.name
             Case "rtbRepDlyTime", "rtbBattSvrSleepTm"
-                sender.Text = CStr(Math.Round(CDbl(CStr(CSng(sender.Text) * 32 / 32)), 2))
-                ' This compares strings, not numbers, so it works on text order. A rounded
-                ' "7.98" snaps to "8".
-                If sender.Text >= "7.96" And sender.Text < "8" Then sender.Text = "8"
+                If sender.Text <> "" Then
+                    sender.Text = CStr(Math.Round(CDbl(CStr(CSng(sender.Text) * 32 / 32)), 2))
+                    ' A rounded 7.98 snaps to 8.
+                    If CDbl(sender.Text) >= 7.96 And CDbl(sender.Text) < 8 Then sender.Text = "8"
+                End If
                 ' When the range check fails, the field goes back to OldValue, the last
                 ' accepted text.
                 If CompareMinMaxRTB(sender) Then
@@ -56,8 +57,10 @@ Partial Public Class frmMain
                     sender.focus()
                 End If
             Case "rtbCALLTONEDuration"
-                sender.Text = CStr(Math.Round(CDbl(CStr(CSng(sender.Text) * 16 / 16)), 2))
-                If sender.Text >= "7.96" And sender.Text < "8" Then sender.Text = "8"
+                If sender.Text <> "" Then
+                    sender.Text = CStr(Math.Round(CDbl(CStr(CSng(sender.Text) * 16 / 16)), 2))
+                    If CDbl(sender.Text) >= 7.96 And CDbl(sender.Text) < 8 Then sender.Text = "8"
+                End If
                 If CompareMinMaxRTB(sender) Then
                     OldValue = sender.text
                 Else
@@ -261,7 +264,8 @@ Partial Public Class frmMain
                 For index = 1 To BtyesToRead - 1
                     Echo = Echo & Chr(DataBuff(index))
                 Next
-                rtbTerminal.AppendText(Echo)
+                Dim txt As String = Echo
+                rtbTerminal.BeginInvoke(New MethodInvoker(Sub() rtbTerminal.AppendText(txt)))
             End If
         End If
     End Sub
