@@ -114,6 +114,11 @@ Partial Public Class frmMain
                         pnlTune.BringToFront()
                         cmdFreq.Focus()
                         Cursor = Cursors.Default
+                    Else
+                        pnlStatus.Visible = False
+                        ResetStatusBar()
+                        EnableMenus("")
+                        Cursor = Cursors.Default
                     End If
                 End If
         End Select
@@ -261,6 +266,7 @@ Partial Public Class frmMain
                     ResetStatusBar()
                     Cursor = Cursors.Default
                     Beep()
+                    EnableMenus("")
                     Exit Sub
                 End If
                 If ListenForModel(RadioType, RadioModel, RadioFirmVersion, MemMapId) = False Then
