@@ -403,7 +403,7 @@ Partial Public Class frmMain
                 rtbFreqAdj.SelectionAlignment = HorizontalAlignment.Center
                 strToSend = formattedHex(_hsbAdjust_1.Value, 2)
             ElseIf NowTuning = 2 Then
-                strToSend = formattedHex(256 + _hsbAdjust_1.Value, 2)
+                strToSend = formattedHex(If(_hsbAdjust_1.Value >= 0, _hsbAdjust_1.Value, 256 + _hsbAdjust_1.Value), 2)
             End If
         End If
 
