@@ -185,7 +185,7 @@ Partial Public Class frmMain
 
         End If
 
-        If CStr(RadioData.UserPrefs.CALLTONEDuration / 16) >= "7.96" Then
+        If (RadioData.UserPrefs.CALLTONEDuration / 16) >= 7.96 Then
             rtbCALLTONEDuration.Text = "8"
         Else
             ' The stored duration is in sixteenths and is shown to two decimals. For example, 40
@@ -244,7 +244,7 @@ Partial Public Class frmMain
             rbMicGainHigh.Checked = False
         End If
 
-        If CStr(RadioData.UserPrefs.PWRSTRBOFFTIM / 32) >= "7.96" Then
+        If (RadioData.UserPrefs.PWRSTRBOFFTIM / 32) >= 7.96 Then
             rtbBattSvrSleepTm.Text = "8"
         Else
             ' The stored sleep time is in thirty-seconds and is shown to two decimals. For
@@ -256,7 +256,7 @@ Partial Public Class frmMain
         rtbResetTime.Text = CStr(RadioData.UserPrefs.RQX_ResetTime)
         rtbResetTime.SelectionAlignment = HorizontalAlignment.Center
 
-        If CStr(RadioData.UserPrefs.RepeaterDelTime / 32) >= "7.96" Then
+        If (RadioData.UserPrefs.RepeaterDelTime / 32) >= 7.96 Then
             rtbRepDlyTime.Text = "8"
         Else
             ' The repeater delay uses the same thirty-seconds scale. For example, 48 shows as 1.5.
