@@ -53,13 +53,20 @@ Public Class EditDialogTests
         Assert.Equal(4, RadioData.UserPrefs.Retries)
     End Sub
 
+    ' Reset puts the defaults in the boxes only: closed without OK, the table keeps its tones.
     <Fact>
-    Public Sub IDCodeFrequencyTableKeepsAnEditedTone()
+    Public Sub IDCodeFrequencyTableKeepsAnEditedToneAndAResetOnlyWithOK()
         main.Run(Sub() main.Form.tsmSelcall_Table.PerformClick(),
                  Sub(f)
                      Dim table = DirectCast(f, frmIDFreqTable)
                      table.rtbIDCode_0.Text = "1234.5"
                      table.cmdOK.PerformClick()
+                 End Sub)
+        Assert.Equal(1234.5F, RadioData.IDCodeTable.IDCODE(0))
+        main.Run(Sub() main.Form.tsmSelcall_Table.PerformClick(),
+                 Sub(f)
+                     DirectCast(f, frmIDFreqTable).cmdReset.PerformClick()
+                     f.Close()
                  End Sub)
         Assert.Equal(1234.5F, RadioData.IDCodeTable.IDCODE(0))
     End Sub

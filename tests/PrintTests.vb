@@ -85,6 +85,20 @@ Public Class PrintTests
         AssertEveryLinePrinted(PrintToPdf()(0))
     End Sub
 
+    ' A channel that sends a selcall ID code prints the ID code table, each of its tones.
+    <Fact>
+    Public Sub ASelcallChannelPrintsTheWholeIDCodeTable()
+        main.Run(Sub() main.Form.mEdit_Frequency.PerformClick(),
+                 Sub(f)
+                     Dim chnl = DirectCast(f, frmConvChnl)
+                     chnl.OptIDCodeEn.Checked = True
+                     chnl.rtbIDCode.Text = "123"
+                     chnl.cmdDone.PerformClick()
+                 End Sub)
+        Assert.Empty(main.Run(Sub() main.Form.mfilePrintPreview.PerformClick(), Sub(f) f.Close()))
+        Assert.Matches("(?m)^  2 +\S+ +6 +\S+ +A +\S+ +REPEAT +\S+\r?\n  3 +\S+ +7 +\S+ +B +\S+", PBox.Text)
+    End Sub
+
     ' The preview renders the report each time, also after a print; only Print prints.
     <Fact>
     Public Sub PrintPreviewShowsTheReportEachTimeAndOnlyPrintPrints()

@@ -45,10 +45,15 @@ Public Class Radio
         Process.Start("kill", "-STOP " & standIn.Id).WaitForExit()
     End Sub
 
+    ' A hung radio answers again.
+    Public Shared Sub [Resume]()
+        Process.Start("kill", "-CONT " & standIn.Id).WaitForExit()
+    End Sub
+
     ' The radio stops and its cable goes, as when it is pulled.
     Public Shared Sub [Stop]()
         If standIn Is Nothing Then Return
-        Process.Start("kill", "-CONT " & standIn.Id).WaitForExit()
+        [Resume]()
         Process.Start("kill", standIn.Id.ToString()).WaitForExit()
         standIn.WaitForExit()
         standIn = Nothing

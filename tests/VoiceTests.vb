@@ -88,12 +88,31 @@ Public Class VoiceTests
     End Sub
 
     <Fact>
-    Public Sub NotASoundFileACancelledChoiceAndARadioNeverReadyRecordNothing()
+    Public Sub NotASoundFileACancelledChoiceARadioNeverReadyAndAClosedDialogRecordNothing()
         Dim sound = Wav()
         ReadRadio()
         Dim next_ As New Queue(Of Action(Of Form))({
             MainForm.FileChoice(sound),
             Sub(f) DirectCast(f, diaRecMsg).cmdRecordWav.PerformClick(), MainForm.FileChoice(Nothing),
+            Sub(f)
+                ' Closed from its title bar while it waits for the radio. Should the wait outlive
+                ' the dialog, it is ended after 15 s as a record error.
+                Radio.Hang()
+                Dim dialog = DirectCast(f, diaRecMsg)
+                Dim closer As New Windows.Forms.Timer With {.Interval = 100}
+                AddHandler closer.Tick, Sub()
+                                            If closer.Interval = 15000 Then
+                                                GetType(diaRecMsg).GetField("RecordErrorTimer", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(dialog, 401)
+                                            ElseIf dialog.Timer1.Enabled Then
+                                                Radio.Resume() ' the radio takes the stop the closing dialog sends
+                                                dialog.Close()
+                                                closer.Interval = 15000
+                                            End If
+                                        End Sub
+                closer.Start()
+                dialog.cmdRecordWav.PerformClick()
+                closer.Dispose()
+            End Sub, MainForm.FileChoice(sound),
             Sub(f)
                 Radio.Hang()
                 DirectCast(f, diaRecMsg).cmdRecordWav.PerformClick()
@@ -105,6 +124,7 @@ Public Class VoiceTests
                                     msgs.rbSnd.PerformClick()
                                     msgs.cmdGreetingRec.PerformClick()
                                     msgs.rbWave.PerformClick()
+                                    msgs.cmdGreetingRec.PerformClick()
                                     msgs.cmdGreetingRec.PerformClick()
                                     msgs.cmdGreetingRec.PerformClick()
                                     msgs.cmdDone.PerformClick()
