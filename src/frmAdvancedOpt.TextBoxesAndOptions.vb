@@ -124,7 +124,7 @@ End Sub
         Select Case sender.name
             Case "rtbDigitalPrimary", "rtbDigitalSecondary"
                 If sender.text <> "" Then
-                    If CDbl(Val(sender.Text = 0)) Then sender.Text = ""
+                    If Not IsNumeric(sender.Text) Then sender.Text = ""
                 End If
                 ' "0", empty and a lone line feed all mean no value and are stored as empty.
                 Select Case sender.text
