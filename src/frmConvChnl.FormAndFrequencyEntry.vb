@@ -194,6 +194,8 @@ Partial Friend Class frmConvChnl
 		Next I
 
 		If IsNumeric(rawfreqstring) Then
+			' A comma in the text is taken to be the fourth character and is turned into the
+			' decimal point, so "150,0025" becomes "150.0025".
 			If (InStr(rawfreqstring, ",")) > 0 Then rawfreqstring = Mid(rawfreqstring, 1, 3) & "." & Mid(rawfreqstring, 5)
 
 			If VHFmodel Then
@@ -213,9 +215,6 @@ Partial Friend Class frmConvChnl
 				remainder12ths = Abs(invalue - (div6ths * 3125))
 
 				If remainder10ths = 0 Then
-					' A comma in the text is taken to be the fourth character and is turned into
-					' the decimal point, so "150,0025" becomes "150.0025".
-					If (InStr(sender.Text, ",")) > 0 Then sender.Text = Mid(sender.Text, 1, 3) & "." & Mid(sender.Text, 5)
 					' The six decimal places show the frequency to 1 Hz.
 					sender.Text = Format(Val(rawfreqstring), "###.000000")
 				ElseIf remainder12ths = 0 Then
@@ -251,7 +250,6 @@ Partial Friend Class frmConvChnl
 				remainder12ths = Abs(invalue - (div6ths * 3125))
 
 				If remainder10ths = 0 Then
-					If (InStr(sender.Text, ",")) > 0 Then sender.Text = Mid(sender.Text, 1, 3) & "." & Mid(sender.Text, 5)
 					sender.Text = Format(Val(rawfreqstring), "###.000000")
 				ElseIf remainder12ths = 0 Then
 					If Narr_3125_Model Then
