@@ -5,7 +5,7 @@ Partial Friend Class frmConvChnl
 
     Public Function CommitConvData() As Boolean
         On Error GoTo bye
-        Dim commitFailed As Boolean = False
+        CommitConvData = True
 
         ' Every write in this function goes to slot 0 of the per-channel arrays.
         SP = 0
@@ -257,13 +257,11 @@ Partial Friend Class frmConvChnl
         End If
 
 
-        CommitConvData = Not commitFailed
         Exit Function
 
 ' Any run-time error lands here, and Resume Next carries on with the statement after the one that
 ' failed, so the remaining settings are still written.
 bye:
-        commitFailed = True
         CommitConvData = False
         Resume Next
     End Function
