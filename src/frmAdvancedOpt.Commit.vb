@@ -165,10 +165,10 @@ Partial Friend Class frmAdvancedOpt
 					rtb_Leave(rtbDecode2ndDur, New System.EventArgs())
 				End If
 				'write 2-tone info from form to Temp_RadioData
-				If Val(rtbEncodeAllCallTone.Text) <> 0 AndAlso rtbEncodeAllCallTone.Text <> "" Then
+				If Val(rtbEncodeAllCallTone.Text) <> 0 Then
 					' The tone is stored as 3000000 divided by the entered value. For example,
-					' 1000 stores 3000 and 1500 stores 2000. The test passes only for non-blank
-					' text with a nonzero value.
+					' 1000 stores 3000 and 1500 stores 2000. The test passes only for a nonzero
+					' value, so blank text is skipped too.
 					Temp_RadioData.PQCinfo(SP).ToneAll = 3000000 / rtbEncodeAllCallTone.Text
 				End If
 				If rtbEncodeAllCallDur.Text <> "" Then
@@ -242,7 +242,7 @@ Partial Friend Class frmAdvancedOpt
 				' The secondary decode tones are written only when the secondary table index is 0.
 				' Any other table leaves Sec_Tone1/2 and Sec_Duration1/2 untouched.
 				If cmbIDCode2.SelectedIndex = 0 Then
-					If Val(rtbDecode1stTone.Text) <> 0 AndAlso rtbDecode1stTone.Text <> "" Then
+					If Val(rtbDecode1stTone.Text) <> 0 Then
 						Temp_RadioData.PQCinfo(SP).Sec_Tone1 = 3000000 / rtbDecode1stTone.Text
 					End If
 					If rtbDecode1stDur.Text <> "" Then
@@ -252,7 +252,7 @@ Partial Friend Class frmAdvancedOpt
 							Temp_RadioData.PQCinfo(SP).Sec_Duration1 = rtbDecode1stDur.Text * CDbl(32) 'calculation borrowed from frmRadioInfo
 						End If
 					End If
-					If Val(rtbDecode2ndTone.Text) <> 0 AndAlso rtbDecode2ndTone.Text <> "" Then
+					If Val(rtbDecode2ndTone.Text) <> 0 Then
 						Temp_RadioData.PQCinfo(SP).Sec_Tone2 = 3000000 / rtbDecode2ndTone.Text
 					End If
 					If rtbDecode2ndDur.Text <> "" Then
