@@ -745,7 +745,7 @@ Module NewPrint
                     .AppendText(dataline + vbNewLine)
                     If (RadioData.NXDNPrefs.NXDN_CD_Mode <> 2) Then
                         dataline = Space(2) & UCase("Receiver Power Save Mode") & ":" & Space(30 - Len(Space(2) & UCase("Receiver Power Save Mode") & ":")) & UCase("On with Sync")
-                    ElseIf (RadioData.NXDNPrefs.NXDN_CD_Mode = 2) Then
+                    Else
                         dataline = Space(2) & UCase("Receiver Power Save Mode") & ":" & Space(30 - Len(Space(2) & UCase("Receiver Power Save Mode") & ":")) & UCase("Always On")
                     End If
                     .AppendText(dataline + vbNewLine)
