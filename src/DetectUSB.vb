@@ -11,10 +11,11 @@ Public Class DetectUSB
 
         CurrComPort = 0
 
-        ' Repeats the full WMI scan until a port number is set; with no cable attached this loop
-        ' keeps running.
+        ' Repeats the full WMI scan until a port number is set; with no cable attached it looks
+        ' again every half second.
         Do While CurrComPort = 0
             result = FindPorts2()
+            If CurrComPort = 0 Then Sleep(500)
         Loop
 
 

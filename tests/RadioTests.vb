@@ -43,8 +43,27 @@ Public Class RadioTests
         Radio.Until(Function() main.Form.lblComStatus.Text = "Dis-Connected", 50)
         Assert.Equal("Dis-Connected", main.Form.lblComStatus.Text)
         Assert.False(main.Form._menuRadio_0.Enabled)
+        ' Waiting for a cable, the program looks for it without keeping a processor busy.
+        Dim used = Process.GetCurrentProcess().TotalProcessorTime
+        Threading.Thread.Sleep(2000)
+        Assert.InRange((Process.GetCurrentProcess().TotalProcessorTime - used).TotalSeconds, 0, 1)
         Radio.Plug(main, "RQX-411")
         Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
+    End Sub
+
+    ' A VHF DMR radio sold outside Canada gets the full VHF frequency table and, read after a
+    ' MURS radio hid it, its series help again.
+    <Fact>
+    Public Sub AVHFDMRRadioReadAfterAMURSOneGetsItsFrequencyTableAndHelp()
+        Radio.Plug(main, "RQX-111M")
+        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
+        Assert.False(main.Form.tsmDMR_Series.Available)
+        Radio.Plug(main, "RQX-117DMR")
+        Assert.Empty(main.Run(Sub() main.Form.mradioRead.PerformClick()))
+        Assert.Equal("RQX-117DMR", ModelName)
+        Assert.Equal(151.625, RadioData.FreqTable(0))
+        Assert.True(main.Form.tsmDMR_Series.Available)
+        Assert.True(main.Form.tsmDMR_Firmware.Available)
     End Sub
 
     <Fact>
