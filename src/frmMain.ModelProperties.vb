@@ -441,11 +441,11 @@ Partial Public Class frmMain
         Select Case ModelName
             Case "RQX-111-CANADA", "RQX-121-XT-CANADA"
                 CAN = True
-            Case "RQX-111NX-CANADA", "RQX-121NX-XT-CANADA", "RQX-117DMR-XT", "RQX-117DMR-XT-CANADA"
+            Case "RQX-111NX-CANADA", "RQX-121NX-XT-CANADA", "RQX-117DMR-XT-CANADA"
                 CAN = True
             Case "RQX-117-CANADA", "RQX-127-XT-CANADA", "RQX-127-HD-CANADA"
                 CAN = True
-            Case "RQX-117NX-CANADA", "RQX-117NX-XT-CANADA", "RQX-117DMR", "RQX-117DMR-CANADA"
+            Case "RQX-117NX-CANADA", "RQX-117NX-XT-CANADA", "RQX-117DMR-CANADA"
                 CAN = True
 
             Case "RQX-411-CANADA", "RQX-421-XT-CANADA"
@@ -499,8 +499,7 @@ Partial Public Class frmMain
         If MURS_Programmer Then
             'Hide everything except Q Series Menu
             tsmQ_Series.Enabled = True
-            ' Only this branch hides menus. No branch here sets Visible back to True, so a hidden
-            ' menu stays hidden for later radios.
+            ' This branch and the MURS one hide menus; a DMR radio shows its series help again.
             tsmNXDN_Series.Visible = False
             tsmDMR_Series.Visible = False
             tsmDMR_Firmware.Visible = False
@@ -521,6 +520,7 @@ Partial Public Class frmMain
             'Hide either menu
             tsmQ_Series.Enabled = False
             tsmDMR_Series.Enabled = True
+            tsmDMR_Series.Visible = True
             tsmNXDN_Series.Enabled = False
         Else
             tsmQ_Series.Enabled = True
